@@ -145,7 +145,7 @@ Partial Public Class Form1
         Dim Nr_Caminho() As String
         Dim nArquivo As String
 
-        Nr_Caminho = Split(novoNomeArquivo, "\")
+        Nr_Caminho = Split(novoNomeArquivo, IO.Path.DirectorySeparatorChar)
         nArquivo = Nr_Caminho(UBound(Nr_Caminho))
         ObtemArquivoImagens = nArquivo
 

@@ -134,7 +134,7 @@ Partial Public Class Form1
             Loop
             dados.Close()
 
-            GBIdade.Visible = MostraIdade()
+            GBIdade.Visible = MostraIdade
             ' The photo name is taken from grid column 5, not from nm_foto in the query above.
             ExibirImagem(dgvDados.Item(5, dgvDados.CurrentRow.Index).Value)
 

@@ -34,7 +34,7 @@ Module modDataBase
         Else
             caminhoDados = LocalBanco
         End If
-        caminhoImagens = MyPath(Application.StartupPath) + "Imagens\"
+        caminhoImagens = MyPath(Application.StartupPath) + "Imagens" + IO.Path.DirectorySeparatorChar
         Dim strConn As String
 
         strConn = "Provider = Microsoft.ACE.OLEDB.12.0;"
@@ -49,16 +49,15 @@ Module modDataBase
     Public nmusuario As String
 
     Public Function MyPath(ByVal AppPath As String) As String
-        AppPath = AppPath.ToLower()
         Dim strFindPath As String, strReplace As String
         strFindPath = "\bin\debug"
         strReplace = "\"
 
-        MyPath = AppPath.Replace(strFindPath, strReplace)
+        MyPath = Replace(AppPath, strFindPath, strReplace, Compare:=CompareMethod.Text)
         strFindPath = "\bin\release"
         strReplace = "\"
-        MyPath = MyPath.Replace(strFindPath, strReplace)
-        If Right(MyPath, 1) <> "\" Then MyPath &= "\"
+        MyPath = Replace(MyPath, strFindPath, strReplace, Compare:=CompareMethod.Text)
+        If Right(MyPath, 1) <> IO.Path.DirectorySeparatorChar Then MyPath &= IO.Path.DirectorySeparatorChar
 
     End Function
 

@@ -1,0 +1,3 @@
+Public Class AboutBox1
+    Inherits System.Windows.Forms.Form
+End Class

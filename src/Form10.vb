@@ -1,0 +1,5 @@
+Public Class Form10
+    Inherits System.Windows.Forms.Form
+    Public Sub ConfiguraGridCEP()
+    End Sub
+End Class

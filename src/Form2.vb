@@ -1,0 +1,3 @@
+Public Class Form2
+
+End Class

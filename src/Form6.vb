@@ -1,0 +1,5 @@
+Public Class Form6
+    Inherits System.Windows.Forms.Form
+    Public Sub ConfiguraGridGeral()
+    End Sub
+End Class
