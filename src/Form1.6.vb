@@ -378,7 +378,7 @@ Partial Public Class Form1
         Form2.CrystalReportViewer1.ResetText()
     End Sub
 
-    Private Sub Btn_Desencarnados_Click(sender As Object, e As EventArgs)
+    Private Sub Btn_Desencarnados_Click(sender As Object, e As EventArgs) Handles Btn_Desencarnados.Click
         If lbl_nomeT.Text = "[]" Or lbl_nomeT.Text = "" Then
             Exit Sub
         End If
@@ -403,15 +403,15 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub DesobsessãoToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub DesobsessãoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DesobsessãoToolStripMenuItem.Click
         FrmDesobsessao.ShowDialog()
     End Sub
 
-    Private Sub CuraToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub CuraToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CuraToolStripMenuItem.Click
         FrmCuraIrrPrece.ShowDialog()
     End Sub
 
-    Private Sub Button1_Click_1(sender As Object, e As EventArgs)
+    Private Sub Button1_Click_1(sender As Object, e As EventArgs) Handles Button1.Click
         If lbl_nomeT.Text = "[]" Or lbl_nomeT.Text = "" Then
             Exit Sub
         End If
@@ -420,7 +420,7 @@ Partial Public Class Form1
         FrmDependente.ShowDialog()
     End Sub
 
-    Private Sub Button2_Click(sender As Object, e As EventArgs)
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles btn_prontuario.Click
 
 
         Form2.Text = "Prontuário"

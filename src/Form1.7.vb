@@ -19,7 +19,7 @@ Partial Public Class Form1
         Me.Num_energ.Value = 0
     End Sub
 
-    Private Sub chk_operacao_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub chk_operacao_CheckedChanged(sender As Object, e As EventArgs) Handles chk_operacao.CheckedChanged
         If chk_operacao.Checked Then
             Me.GroupBox5.Enabled = True
             Me.GroupBox5.Visible = True

@@ -994,6 +994,16 @@ Partial Class Form1
         Me.chkTer.Text = "3ª feira"
         Me.chkTer.UseVisualStyleBackColor = True
         '
+        'chk_operacao
+        '
+        Me.chk_operacao.AutoSize = True
+        Me.chk_operacao.Location = New System.Drawing.Point(25, 307)
+        Me.chk_operacao.Name = "chk_operacao"
+        Me.chk_operacao.Size = New System.Drawing.Size(122, 17)
+        Me.chk_operacao.TabIndex = 73
+        Me.chk_operacao.Text = "Operação Espiritual"
+        Me.chk_operacao.UseVisualStyleBackColor = True
+        '
         'GroupBox5
         '
         Me.GroupBox5.Controls.Add(Me.Label18)
