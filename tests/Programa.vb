@@ -114,13 +114,16 @@ Public Module Programa
 
     ''' <summary>A new database from the shipped schema, no settings file, and no form open.</summary>
     Public Sub NovoBanco()
-        For Each campo In Forms.GetType().GetFields()
-            Dim janela = TryCast(campo.GetValue(Forms), Form)
-            If janela IsNot Nothing Then
-                janela.Dispose()
-                campo.SetValue(Forms, Nothing)
-            End If
-        Next
+        ' My.Forms is kept per thread, so the program's forms are the ones of its own thread.
+        NaInterface(Sub()
+                        For Each campo In Forms.GetType().GetFields()
+                            Dim janela = TryCast(campo.GetValue(Forms), Form)
+                            If janela IsNot Nothing Then
+                                janela.Dispose()
+                                campo.SetValue(Forms, Nothing)
+                            End If
+                        Next
+                    End Sub)
         modDataBase.Conn?.Close()
         For Each arquivo In deixados
             IO.File.Delete(Pasta & arquivo)
