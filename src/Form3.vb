@@ -5,9 +5,9 @@
 Public Class Form3
     Public id_cadastro As Integer
     ' The id_afinidade of each item of cb_afinidade, in the same order.
-    Private afinidades As New List(Of Long)
+    Private afinidades As New List(Of Integer)
     ' The id_desenc of the relative being edited; 0 while a new one is typed.
-    Private id_desenc As Long
+    Private id_desenc As Integer
 
     Private Sub Form3_Load(sender As Object, e As EventArgs) Handles Me.Load
         Call LimpaCampos()
@@ -64,7 +64,7 @@ Public Class Form3
             Cmd.CommandText = strSQL
             Dim dr As OleDb.OleDbDataReader = Cmd.ExecuteReader
             While dr.Read
-                afinidades.Add(CLng(dr.Item("id_afinidade")))
+                afinidades.Add(CInt(dr.Item("id_afinidade")))
                 cb_afinidade.Items.Add(dr.Item("ds_afinidade").ToString)
             End While
             dr.Close()
@@ -120,7 +120,7 @@ Public Class Form3
         id_desenc = dgvDesencarnados.Item(0, Linha).Value
         txt_nome.Text = dgvDesencarnados.Item(1, Linha).Value
         ' A blank id_afinidade gives 0, which is no item, so nothing is selected.
-        cb_afinidade.SelectedIndex = afinidades.IndexOf(CLng(Val(dgvDesencarnados.Item(2, Linha).Value)))
+        cb_afinidade.SelectedIndex = afinidades.IndexOf(CInt(Val(dgvDesencarnados.Item(2, Linha).Value)))
         chk_listar.Checked = dgvDesencarnados.Item(4, Linha).Value
         txt_nome.Select()
     End Sub
@@ -171,7 +171,7 @@ Public Class Form3
             Cmd.Connection = Conn
             Cmd.CommandText = strSQL
             Cmd.Parameters.AddWithValue("@id_cadastro", id_cadastro)
-            Cmd.Parameters.AddWithValue("@id_desenc", CLng(dgvDesencarnados.Item(0, Linha).Value))
+            Cmd.Parameters.AddWithValue("@id_desenc", CInt(dgvDesencarnados.Item(0, Linha).Value))
             Cmd.ExecuteNonQuery()
         Catch ex As Exception
             MessageBox.Show(ex.Message)

@@ -5,9 +5,9 @@
 Public Class FrmDependente
     Public id_cadastro As Integer
     ' The id_afinidade of each item of cb_afinidade, in the same order.
-    Private afinidades As New List(Of Long)
+    Private afinidades As New List(Of Integer)
     ' The ID_DEPENDENTE of the dependent being edited; 0 while a new one is typed.
-    Private id_dependente As Long
+    Private id_dependente As Integer
 
     Private Sub FrmDependente_Load(sender As Object, e As EventArgs) Handles Me.Load
         Call PreencheCombo()
@@ -75,7 +75,7 @@ Public Class FrmDependente
             Cmd.CommandText = strSQL
             Dim dr As OleDb.OleDbDataReader = Cmd.ExecuteReader
             While dr.Read
-                afinidades.Add(CLng(dr.Item("id_afinidade")))
+                afinidades.Add(CInt(dr.Item("id_afinidade")))
                 cb_afinidade.Items.Add(dr.Item("ds_afinidade").ToString)
             End While
             dr.Close()
@@ -135,7 +135,7 @@ Public Class FrmDependente
         id_dependente = dgvDependente.Item(0, Linha).Value
         txt_nome.Text = dgvDependente.Item(1, Linha).Value
         ' A blank ID_AFINIDADE gives 0, which is no item, so nothing is selected.
-        cb_afinidade.SelectedIndex = afinidades.IndexOf(CLng(Val(dgvDependente.Item(2, Linha).Value)))
+        cb_afinidade.SelectedIndex = afinidades.IndexOf(CInt(Val(dgvDependente.Item(2, Linha).Value)))
         chk_prece.Checked = dgvDependente.Item(4, Linha).Value
         chk_cura.Checked = dgvDependente.Item(5, Linha).Value
         chk_irradiacao.Checked = dgvDependente.Item(6, Linha).Value
@@ -190,7 +190,7 @@ Public Class FrmDependente
             Cmd.Connection = Conn
             Cmd.CommandText = strSQL
             Cmd.Parameters.AddWithValue("@id_cadastro", id_cadastro)
-            Cmd.Parameters.AddWithValue("@id_dependente", CLng(dgvDependente.Item(0, Linha).Value))
+            Cmd.Parameters.AddWithValue("@id_dependente", CInt(dgvDependente.Item(0, Linha).Value))
             Cmd.ExecuteNonQuery()
         Catch ex As Exception
             MessageBox.Show(ex.Message)

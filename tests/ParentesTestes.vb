@@ -89,9 +89,9 @@ Public Class ParentesTestes
         Dim vistos = Abrir(Of FrmDependente)(Function() Forms.Form1.Button1,
             Sub(f)
                 recusa = Sobre(Sub() f.btn_salvar.PerformClick(), DialogResult.OK)
-                f.txt_nome.Text = "Carla" : f.cb_afinidade.SelectedIndex = 2 : f.chk_prece.Checked = True : f.chk_cura.Checked = True
+                f.txt_nome.Text = "Carla" : f.cb_afinidade.SelectedIndex = 2 : f.chk_prece.Checked = True : f.chk_irradiacao.Checked = True
                 f.btn_salvar.PerformClick()
-                f.txt_nome.Text = "Davi" : f.chk_irradiacao.Checked = True
+                f.txt_nome.Text = "Davi" : f.chk_cura.Checked = True : f.chk_irradiacao.Checked = True
                 f.btn_salvar.PerformClick()
                 f.dgvDependente.CurrentCell = f.dgvDependente(1, 1)
                 f.btn_editar.PerformClick()
@@ -100,7 +100,7 @@ Public Class ParentesTestes
             End Sub)
         Assert.Equal({"FrmDependente"}, vistos)
         Assert.Equal({"Informe o nome do dependente."}, recusa)
-        Assert.Equal({New Object() {1L, "Carla", 3L, True, True, False}, New Object() {2L, "Davi Lima", DBNull.Value, False, False, True}},
+        Assert.Equal({New Object() {1L, "Carla", 3L, True, False, True}, New Object() {2L, "Davi Lima", DBNull.Value, False, True, True}},
                      Consultar("SELECT id_dependente, nm_nome, id_afinidade, fl_prece, fl_cura, fl_irradiacao FROM dependente WHERE id_cadastro = 2 ORDER BY id_dependente"))
 
         Dim nome = "", lista = ""
@@ -112,8 +112,13 @@ Public Class ParentesTestes
                 Sobre(Sub() f.btn_excluir.PerformClick(), DialogResult.Yes)
             End Sub)
         Assert.Equal("BRUNO", nome)
-        Assert.Equal("1 Carla 3 Filho(a) True True False;2 Davi Lima   False False True", lista)
+        Assert.Equal("1 Carla 3 Filho(a) True False True;2 Davi Lima   False True True", lista)
         Assert.Equal({New Object() {"Davi Lima"}}, Consultar("SELECT nm_nome FROM dependente"))
+
+        ' Opened for Ana, the form shows her (no) dependents, not Bruno's.
+        NaInterface(Sub() Forms.Form1.dgvDados.CurrentCell = Forms.Form1.dgvDados(0, 0))
+        Abrir(Of FrmDependente)(Function() Forms.Form1.Button1, Sub(f) lista = f.lblnome.Text & " " & f.lblrecord.Text)
+        Assert.Equal("ANA [Total : 0 registros]", lista)
     End Sub
 
     <Fact>
