@@ -150,7 +150,7 @@ Partial Public Class Form1
                     If IsDBNull(cfr("dt_agenda")) Then
                         m = MessageBox.Show(Me, "Agendar avaliação para o dia " & Format(dtp_retornoAv2.Value, "dd/MM/yyyy") & "?", "Agendar avaliação", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation)
                         If CDbl(m) = vbYes Then
-                            strSQL = "INSERT INTO agenda ( nm_nome,dt_agenda ) VALUES(""" & lbl_nomeT.Text.Replace("""", """""") & """,""" & Format(dtp_retornoAv2.Value, "dd/MM/yyyy") & """)"
+                            strSQL = "UPDATE agenda set dt_agenda = """ & Format(dtp_retornoAv2.Value, "dd/MM/yyyy") & """ WHERE ucase(NM_NOME)='" & lbl_nomeT.Text.ToUpper.Replace("'", "''") & "' And dt_agenda Is Null And fl_comparecimento=false"
                             ExecutaSQL(strSQL)
                         End If
                     Else

@@ -16,6 +16,8 @@ Public Module Programa
 
     Private Function IniciarLinha() As Thread
         Dim t As New Thread(Sub()
+                                ' The program runs under LANG=pt_BR.UTF-8 (dates dd/MM/yyyy); the test host may not.
+                                Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("pt-BR")
                                 For Each acao In fila.GetConsumingEnumerable()
                                     acao()
                                 Next
@@ -114,6 +116,8 @@ Public Module Programa
 
     ''' <summary>A new database from the shipped schema, no settings file, and no form open.</summary>
     Public Sub NovoBanco()
+        ' My.Forms is kept per thread, so the program's forms are disposed on its own thread.
+        NaInterface(Sub()
         For Each campo In Forms.GetType().GetFields()
             Dim janela = TryCast(campo.GetValue(Forms), Form)
             If janela IsNot Nothing Then
@@ -121,6 +125,7 @@ Public Module Programa
                 campo.SetValue(Forms, Nothing)
             End If
         Next
+                    End Sub)
         modDataBase.Conn?.Close()
         For Each arquivo In deixados
             IO.File.Delete(Pasta & arquivo)
