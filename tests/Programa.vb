@@ -16,6 +16,8 @@ Public Module Programa
 
     Private Function IniciarLinha() As Thread
         Dim t As New Thread(Sub()
+                                ' The program runs under LANG=pt_BR.UTF-8 (dates dd/MM/yyyy); the test host may not.
+                                Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("pt-BR")
                                 For Each acao In fila.GetConsumingEnumerable()
                                     acao()
                                 Next
