@@ -114,6 +114,8 @@ Public Module Programa
 
     ''' <summary>A new database from the shipped schema, no settings file, and no form open.</summary>
     Public Sub NovoBanco()
+        ' My.Forms keeps its default instances per thread, so they are disposed on the program's.
+        NaInterface(Sub()
         For Each campo In Forms.GetType().GetFields()
             Dim janela = TryCast(campo.GetValue(Forms), Form)
             If janela IsNot Nothing Then
@@ -121,6 +123,7 @@ Public Module Programa
                 campo.SetValue(Forms, Nothing)
             End If
         Next
+                    End Sub)
         modDataBase.Conn?.Close()
         For Each arquivo In deixados
             IO.File.Delete(Pasta & arquivo)

@@ -10,7 +10,7 @@ Namespace Global.AutoUpdaterDotNET
 
         Public Shared Sub Start(appCast As String)
             Dim contexto = If(SynchronizationContext.Current, New SynchronizationContext)
-            Dim versaoAtual = Reflection.Assembly.GetEntryAssembly()?.GetName().Version
+            Dim versaoAtual = Reflection.Assembly.GetExecutingAssembly().GetName().Version
             Dim leitura As New Thread(
                 Sub()
                     Try

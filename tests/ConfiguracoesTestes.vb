@@ -1,0 +1,188 @@
+Imports System.Drawing
+Imports System.Reflection
+
+Public Class ConfiguracoesTestes
+
+    Private Shared Function Temporaria() As String
+        Return IO.Path.Combine(IO.Path.GetTempPath(), "daldero_" & Guid.NewGuid().ToString("N")) & IO.Path.DirectorySeparatorChar
+    End Function
+
+    ''' <summary>
+    ''' Starts the program again on the same files: the default forms go as in NovoBanco, the
+    ''' settings held in memory are forgotten and the administrator logs in. Returns what was seen.
+    ''' </summary>
+    Private Shared Function Reiniciar() As List(Of String)
+        Dim vistos As List(Of String) = Nothing
+        NaInterface(
+            Sub()
+                For Each campo In Forms.GetType().GetFields()
+                    Dim janela = TryCast(campo.GetValue(Forms), Form)
+                    If janela IsNot Nothing Then janela.Dispose() : campo.SetValue(Forms, Nothing)
+                Next
+                modDataBase.Conn?.Close()
+                buscadinamica = 0 : MostraIdade = False : CorDestaque = ""
+                vistos = Responder(Sub() Forms.Form1.Show(), Login("admin", "admin"))
+            End Sub)
+        Return vistos
+    End Function
+
+    ''' <summary>Answers Mono's file dialog: types the file name and clicks its Open button.</summary>
+    Private Shared Function Escolher(arquivo As String) As Action(Of Form)
+        Return Sub(janela)
+                   Const privado = BindingFlags.NonPublic Or BindingFlags.Instance
+                   Dim dialogo = janela.GetType().GetField("owner", privado).GetValue(janela)
+                   CType(GetType(FileDialog).GetField("fileNameComboBox", privado).GetValue(dialogo), ComboBox).Text = arquivo
+                   CType(GetType(FileDialog).GetField("openSaveButton", privado).GetValue(dialogo), Button).PerformClick()
+               End Sub
+    End Function
+
+    <Fact>
+    Public Sub Opcoes_grava_seis_configuracoes_lidas_ao_reiniciar_e_o_fechamento_faz_o_backup_na_pasta()
+        Dim backup = Temporaria()
+        Try
+            Iniciar()
+            Consultar("INSERT INTO cadastro (nm_nome, nm_nome_l) VALUES ('Maria', 'MARIA'), ('Mariana', 'MARIANA'), ('José', 'JOSE')")
+            IO.File.WriteAllText(nomeArquivoINI(), "")
+            Dim opcoes As Form5 = Nothing
+            Dim preencher As Action(Of Form) =
+                Sub(f)
+                    opcoes = f
+                    opcoes.txt_qtd.Text = "3"
+                    opcoes.txt_localCEPS.Text = backup
+                    opcoes.txt_localbackup.Text = backup
+                    opcoes.chk_idade.Checked = True
+                    opcoes.cbdestaque.Text = "azul"
+                    opcoes.btn_ok.PerformClick()
+                End Sub
+            NaInterface(Sub() Assert.Equal({"Form5"}, Responder(Sub() Forms.Form1.OpçõesToolStripMenuItem.PerformClick(), preencher)))
+            Assert.True(IO.Directory.Exists(backup))
+            Assert.Contains("LocalBanco=" & Pasta, IO.File.ReadAllText(nomeArquivoINI()))
+
+            Assert.Equal({"LoginForm1"}, Reiniciar())
+            NaInterface(
+                Sub()
+                    Dim form1 = Forms.Form1
+                    form1.txtProcura.Text = "Ma"
+                    Assert.Equal(3, form1.dgvDados.RowCount)
+                    form1.txtProcura.Text = "Mar"
+                    Assert.Equal(2, form1.dgvDados.RowCount)
+                    form1.TabControl1.SelectedIndex = 1
+                    Assert.True(form1.GBIdade.Visible)
+                    Assert.Equal("azul", CorDestaque)
+                    Responder(Sub() form1.OpçõesToolStripMenuItem.PerformClick(), CType(Sub(f) f.Close(), Action(Of Form)))
+                    Assert.Equal({"3", Pasta, backup, backup, "True", "azul"},
+                                 {opcoes.txt_qtd.Text, opcoes.txt_localbanco.Text, opcoes.txt_localCEPS.Text,
+                                  opcoes.txt_localbackup.Text, opcoes.chk_idade.Checked.ToString(), opcoes.cbdestaque.Text})
+                    Assert.Empty(Responder(Sub() form1.Close()))
+                End Sub)
+            Assert.True(IO.File.Exists(backup & "DALDERO_" & Date.Today.ToString("ddMMyyyy") & ".accdb"))
+        Finally
+            If IO.Directory.Exists(backup) Then IO.Directory.Delete(backup, True)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Sair_pergunta_antes_e_so_o_primeiro_fechamento_do_dia_copia_o_banco()
+        Dim backup = Temporaria()
+        Dim hoje = backup & "DALDERO_" & Date.Today.ToString("ddMMyyyy") & ".accdb"
+        Try
+            Iniciar()
+            IO.Directory.CreateDirectory(backup)
+            IO.File.WriteAllText(hoje, "primeira")
+            WritePrivateProfileString("Opcoes", "LocalBackup", backup, nomeArquivoINI())
+            NaInterface(
+                Sub()
+                    Dim form1 = Forms.Form1
+                    Dim sair As Action =
+                        Sub()
+                            form1.Button12.PerformClick()
+                            form1.SairToolStripMenuItem.PerformClick()
+                        End Sub
+                    Assert.Equal({"Tem certeza que deseja sair?", "Tem certeza que deseja sair?"}, Responder(sair, DialogResult.No, DialogResult.No))
+                    Assert.True(form1.Visible)
+                    Assert.Empty(Responder(Sub() form1.Close()))
+                End Sub)
+            Assert.Equal("primeira", IO.File.ReadAllText(hoje))
+        Finally
+            IO.Directory.Delete(backup, True)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Foto_de_Procurar_vai_para_Imagens_volta_ao_reabrir_e_os_botoes_poem_o_marcador()
+        Dim origem = Temporaria()
+        Dim nome = "foto_" & Guid.NewGuid().ToString("N") & ".png"
+        Dim copia = Pasta & "Imagens/" & nome
+        Try
+            IO.Directory.CreateDirectory(origem)
+            Using foto As New Bitmap(7, 5)
+                foto.Save(origem & nome, Imaging.ImageFormat.Png)
+            End Using
+            Iniciar()
+            NaInterface(
+                Sub()
+                    Dim form1 = Forms.Form1
+                    Dim vistas As New List(Of Size)
+                    Dim ver = Sub() vistas.Add(form1.picImagem.Image.Size)
+                    Dim passos As Action =
+                        Sub()
+                            form1.btnAdicionar.PerformClick() : ver()
+                            form1.btncancelar.PerformClick()
+                            form1.btnAdicionar.PerformClick()
+                            form1.txtnome.Text = "Maria"
+                            form1.btnProcurar.PerformClick() : ver()
+                            form1.btnSalvar.PerformClick() : ver()
+                            Assert.True(IO.File.Exists(copia))
+                            Assert.Equal(nome, Consultar("SELECT nm_foto FROM cadastro")(0)(0))
+                            CepTestes.DuploClique(form1.dgvDados, 0) : ver()
+                            form1.btnEditar.PerformClick()
+                            form1.btncancelar.PerformClick() : ver()
+                            CepTestes.DuploClique(form1.dgvDados, 0)
+                            form1.btnEditar.PerformClick()
+                            form1.btnDeletarImagem.PerformClick() : ver()
+                            form1.btnSalvar.PerformClick()
+                        End Sub
+                    form1.TabControl1.SelectedIndex = 1
+                    Dim vistos = Responder(passos, Escolher(origem & nome), DialogResult.OK, DialogResult.OK)
+                    Dim marcador = Image.FromFile(Pasta & "Imagens/people.png").Size, foto = New Size(7, 5)
+                    Assert.Equal({marcador, foto, marcador, foto, marcador, marcador}, vistas)
+                    Assert.Equal({"", "Registros Atualizados com Sucesso.", "Registros Atualizados com Sucesso."}, vistos)
+                End Sub)
+            Assert.False(IO.File.Exists(copia))
+            Assert.Equal("", Consultar("SELECT nm_foto FROM cadastro")(0)(0))
+        Finally
+            IO.Directory.Delete(origem, True)
+            IO.File.Delete(copia)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub AutoUpdater_oferece_so_versao_mais_nova_e_se_cala_se_o_endereco_nao_se_le()
+        Dim xml = IO.Path.GetTempFileName()
+        Try
+            Iniciar()
+            NaInterface(
+                Sub()
+                    Dim vistos As New List(Of String)
+                    For Each versao In {"99.0.0.0", "1.0.0.0", ""}
+                        IO.File.WriteAllText(xml, "<item><version>" & versao & "</version><url>http://updates.example/d.zip</url></item>")
+                        Dim endereco = New Uri(xml & If(versao = "", ".nada", "")).AbsoluteUri
+                        Dim esperar As Action =
+                            Sub()
+                                AutoUpdaterDotNET.AutoUpdater.Start(endereco)
+                                Dim fim = Date.Now.AddSeconds(1)
+                                While Date.Now < fim
+                                    Application.DoEvents()
+                                End While
+                            End Sub
+                        vistos.AddRange(Responder(esperar, DialogResult.No))
+                    Next
+                    Assert.Single(vistos)
+                    Assert.StartsWith("Há uma nova versão (99.0.0.0) disponível.", vistos(0))
+                End Sub)
+        Finally
+            IO.File.Delete(xml)
+        End Try
+    End Sub
+
+End Class
