@@ -1,8 +1,9 @@
 -- Schema of DALDERO.accdb for the SQLite stand-in of stubs/OleDb: every table and column that the
--- program reads or writes. Yes/No columns default to false, as in Access.
+-- program reads or writes. Yes/No columns default to false, as in Access. Names declared COLLATE
+-- NOCASE sort and compare as Access does (the stand-in gives NOCASE the program culture's order).
 CREATE TABLE cadastro (
     id_cadastro INTEGER PRIMARY KEY AUTOINCREMENT,
-    nm_nome TEXT, nm_nome_l TEXT, nm_mae TEXT, dt_nascimento DATE, nu_cpf TEXT,
+    nm_nome TEXT COLLATE NOCASE, nm_nome_l TEXT, nm_mae TEXT, dt_nascimento DATE, nu_cpf TEXT,
     tx_endereco TEXT DEFAULT '', nu_numero TEXT DEFAULT '', tx_complemento TEXT DEFAULT '',
     nm_bairro TEXT DEFAULT '', nm_cidade TEXT DEFAULT '', sg_estado TEXT DEFAULT '', nu_cep TEXT,
     dt_cadastro DATE, dt_atualizacao DATE, tx_telefone TEXT, tx_email TEXT, cd_sexo LONG DEFAULT 0,

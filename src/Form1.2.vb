@@ -400,7 +400,7 @@ Partial Public Class Form1
 
             RetornaDados()
 
-            txtProcura.AppendText("")
+            txtProcura.SelectionStart = txtProcura.TextLength
         End If
     End Sub
 

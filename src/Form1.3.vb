@@ -409,6 +409,7 @@ Partial Public Class Form1
     Private Sub PreencheTratamento(Optional ByVal blnProcura As Boolean = False)
 
         dgvTratamento.Rows.Clear()
+        If dgvDados.CurrentRow Is Nothing Then Exit Sub
 
         strSQL = "SELECT nm_nome, " &
             " FORMAT(t.id_tratamento,'00000') AS tratamento, FORMAT(t.id_cadastro,'00000') AS cadastro," &

@@ -16,6 +16,7 @@ Partial Public Class Form1
     Private Sub PreenchePresenca(Optional ByVal blnProcura As Boolean = False)
 
         dgvpresenca.Rows.Clear()
+        If dgvDados.CurrentRow Is Nothing Then Exit Sub
 
         ' An attendance is listed only if its treatment belongs to the same person, because of the
         ' join on both id_cadastro and id_tratamento. FORMAT pads ids to five digits, so 42

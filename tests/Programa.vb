@@ -21,6 +21,9 @@ Public Module Programa
                                 Next
                             End Sub)
         t.SetApartmentState(ApartmentState.STA)
+        ' The program's culture, as its start command gives it (LANG=pt_BR.UTF-8): dates dd/MM/yyyy.
+        t.CurrentCulture = New Globalization.CultureInfo("pt-BR")
+        t.CurrentUICulture = t.CurrentCulture
         t.IsBackground = True
         t.Start()
         Return t
@@ -114,13 +117,16 @@ Public Module Programa
 
     ''' <summary>A new database from the shipped schema, no settings file, and no form open.</summary>
     Public Sub NovoBanco()
-        For Each campo In Forms.GetType().GetFields()
-            Dim janela = TryCast(campo.GetValue(Forms), Form)
-            If janela IsNot Nothing Then
-                janela.Dispose()
-                campo.SetValue(Forms, Nothing)
-            End If
-        Next
+        ' My.Forms is kept per thread: the program's forms are those of its own thread.
+        NaInterface(Sub()
+                        For Each campo In Forms.GetType().GetFields()
+                            Dim janela = TryCast(campo.GetValue(Forms), Form)
+                            If janela IsNot Nothing Then
+                                janela.Dispose()
+                                campo.SetValue(Forms, Nothing)
+                            End If
+                        Next
+                    End Sub)
         modDataBase.Conn?.Close()
         For Each arquivo In deixados
             IO.File.Delete(Pasta & arquivo)

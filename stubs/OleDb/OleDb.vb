@@ -133,6 +133,20 @@ Namespace Global.System.Data.OleDb
     End Class
 
     ''' <summary>
+    ''' Access compares and sorts text as the program's culture does, ignoring case: "Álvaro" among
+    ''' the A's, "bruno" before "Carla". Columns that the schema declares COLLATE NOCASE take this
+    ''' order in place of SQLite's, which sorts by character code.
+    ''' </summary>
+    <SqliteFunction(Name:="NOCASE", FuncType:=FunctionType.Collation)>
+    Friend Class OrdemDoAccess
+        Inherits SqliteFunction
+
+        Public Overrides Function Compare(param1 As String, param2 As String) As Integer
+            Return String.Compare(param1, param2, CultureInfo.CurrentCulture, CompareOptions.IgnoreCase)
+        End Function
+    End Class
+
+    ''' <summary>
     ''' Rewrites Jet SQL for SQLite: "..." literals, &amp; concatenation, bare Now, UCASE and FORMAT;
     ''' a date or time written as text in dd/MM/yyyy [HH:mm[:ss]] or HH:mm[:ss] is stored as ISO text
     ''' (a time alone on 30/12/1899, as Access keeps it), so that it sorts, compares and reads back as
