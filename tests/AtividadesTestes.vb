@@ -1,11 +1,4 @@
-Imports System.Reflection
-
 Public Class AtividadesTestes
-
-    ''' <summary>Raises a control's event as a mouse would (OnCellClick, OnDoubleClick…).</summary>
-    Private Shared Sub Disparar(controle As Control, evento As String, args As EventArgs)
-        controle.GetType().GetMethod("On" & evento, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {args.GetType()}, Nothing).Invoke(controle, {args})
-    End Sub
 
     ''' <summary>Starts Form1 on a database set up by sql and loads its first person.</summary>
     Private Shared Sub IniciarComPessoa(ParamArray sql As String())
@@ -17,7 +10,7 @@ Public Class AtividadesTestes
         NaInterface(Sub()
                         Responder(Sub() Forms.Form1.Show(), Login("admin", "admin"), DialogResult.OK)
                         Forms.Form1.dgvDados.CurrentCell = Forms.Form1.dgvDados(0, 0)
-                        Disparar(Forms.Form1.dgvDados, "DoubleClick", EventArgs.Empty)
+                        Disparar(Forms.Form1.dgvDados, "OnDoubleClick", EventArgs.Empty)
                     End Sub)
     End Sub
 
@@ -33,8 +26,8 @@ Public Class AtividadesTestes
                 f.btn_busca.PerformClick()
                 Assert.Equal({"ANA LIMA", "PEDRO LIMA"}, {f.dgvCura(2, 0).Value, f.dgvCura(2, 1).Value})
                 Assert.Equal("ANA LIMA", f.dgvCura(3, 1).Value)
-                Disparar(f.dgvCura, "CellClick", New DataGridViewCellEventArgs(4, 0))
-                Disparar(f.dgvCura, "CellClick", New DataGridViewCellEventArgs(4, 1))
+                Disparar(f.dgvCura, "OnCellClick", New DataGridViewCellEventArgs(4, 0))
+                Disparar(f.dgvCura, "OnCellClick", New DataGridViewCellEventArgs(4, 1))
                 f.txt_busca.Clear()
                 f.btn_sair.PerformClick()
             End Sub, Action(Of Form))))
@@ -88,7 +81,7 @@ Public Class AtividadesTestes
                 ' Bruno (in 3 days) comes before Ana (in 7).
                 Assert.Equal("[Total : 2 registros]", f.lblrecord.Text)
                 Assert.Equal({"ANA LIMA", avaliacao}, {f.dgvGeral(1, 1).Value, f.dgvGeral(2, 1).Value})
-                Disparar(f.dgvGeral, "CellClick", New DataGridViewCellEventArgs(3, 1))
+                Disparar(f.dgvGeral, "OnCellClick", New DataGridViewCellEventArgs(3, 1))
                 f.btn_sair.PerformClick()
             End Sub, Action(Of Form))))
 

@@ -1,34 +1,3 @@
-Imports System.Reflection
-
-''' <summary>What the mouse does on the program's grids, which have no PerformClick.</summary>
-Friend Module Mouse
-
-    Sub Disparar(controle As Control, evento As String, e As EventArgs)
-        controle.GetType().GetMethod(evento, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(controle, {e})
-    End Sub
-
-    ''' <summary>A click on a cell: it becomes current, then the grid's click events follow in order.</summary>
-    Sub Clicar(grade As DataGridView, linha As Integer, Optional coluna As Integer = 0)
-        grade.CurrentCell = grade(coluna, linha)
-        Disparar(grade, "OnCellClick", New DataGridViewCellEventArgs(coluna, linha))
-        Disparar(grade, "OnCellContentClick", New DataGridViewCellEventArgs(coluna, linha))
-        Disparar(grade, "OnCellMouseClick", New DataGridViewCellMouseEventArgs(coluna, linha, 0, 0, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)))
-        Disparar(grade, "OnClick", EventArgs.Empty)
-    End Sub
-
-    ''' <summary>Atualizar, a click on the first person, then the tab aba.</summary>
-    Sub AbrirFicha(aba As TabPage)
-        Forms.Form1.btnAtualizar.PerformClick()
-        Clicar(Forms.Form1.dgvDados, 0)
-        Forms.Form1.TabControl1.SelectedTab = aba
-    End Sub
-
-    Function Coluna(grade As DataGridView, indice As Integer) As Object()
-        Return grade.Rows.Cast(Of DataGridViewRow).Select(Function(l) l.Cells(indice).Value).ToArray()
-    End Function
-
-End Module
-
 Public Class CadastroTestes
 
     <Fact>

@@ -3,12 +3,6 @@ Imports Mono.Data.Sqlite
 
 Public Class CepTestes
 
-    ''' <summary>Double-clicks a grid row as the user does (Control.OnDoubleClick raises DoubleClick).</summary>
-    Friend Shared Sub DuploClique(grade As DataGridView, linha As Integer)
-        grade.CurrentCell = grade(0, linha)
-        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grade, {EventArgs.Empty})
-    End Sub
-
     <Fact>
     Public Sub Busca_CEP_acha_o_CEP_pela_rua_e_preenche_o_endereco_da_ficha()
         Iniciar()

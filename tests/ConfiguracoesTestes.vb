@@ -7,25 +7,6 @@ Public Class ConfiguracoesTestes
         Return IO.Path.Combine(IO.Path.GetTempPath(), "daldero_" & Guid.NewGuid().ToString("N")) & IO.Path.DirectorySeparatorChar
     End Function
 
-    ''' <summary>
-    ''' Starts the program again on the same files: the default forms go as in NovoBanco, the
-    ''' settings held in memory are forgotten and the administrator logs in. Returns what was seen.
-    ''' </summary>
-    Private Shared Function Reiniciar() As List(Of String)
-        Dim vistos As List(Of String) = Nothing
-        NaInterface(
-            Sub()
-                For Each campo In Forms.GetType().GetFields()
-                    Dim janela = TryCast(campo.GetValue(Forms), Form)
-                    If janela IsNot Nothing Then janela.Dispose() : campo.SetValue(Forms, Nothing)
-                Next
-                modDataBase.Conn?.Close()
-                buscadinamica = 0 : MostraIdade = False : CorDestaque = ""
-                vistos = Responder(Sub() Forms.Form1.Show(), Login("admin", "admin"))
-            End Sub)
-        Return vistos
-    End Function
-
     ''' <summary>Answers Mono's file dialog: types the file name and clicks its Open button.</summary>
     Private Shared Function Escolher(arquivo As String) As Action(Of Form)
         Return Sub(janela)
@@ -58,7 +39,7 @@ Public Class ConfiguracoesTestes
             Assert.True(IO.Directory.Exists(backup))
             Assert.Contains("LocalBanco=" & Pasta, IO.File.ReadAllText(nomeArquivoINI()))
 
-            Assert.Equal({"LoginForm1"}, Reiniciar())
+            Assert.Equal({"LoginForm1"}, Reiniciar(Login("admin", "admin")))
             NaInterface(
                 Sub()
                     Dim form1 = Forms.Form1
@@ -134,10 +115,10 @@ Public Class ConfiguracoesTestes
                             form1.btnSalvar.PerformClick() : ver()
                             Assert.True(IO.File.Exists(copia))
                             Assert.Equal(nome, Consultar("SELECT nm_foto FROM cadastro")(0)(0))
-                            CepTestes.DuploClique(form1.dgvDados, 0) : ver()
+                            DuploClique(form1.dgvDados, 0) : ver()
                             form1.btnEditar.PerformClick()
                             form1.btncancelar.PerformClick() : ver()
-                            CepTestes.DuploClique(form1.dgvDados, 0)
+                            DuploClique(form1.dgvDados, 0)
                             form1.btnEditar.PerformClick()
                             form1.btnDeletarImagem.PerformClick() : ver()
                             form1.btnSalvar.PerformClick()

@@ -29,13 +29,6 @@ Public Class ParentesTestes
         Return vistos
     End Function
 
-    ''' <summary>Answers the dialogs that acao opens over an open modal window, which stays open.</summary>
-    Private Function Sobre(acao As Action, ParamArray respostas As Object()) As List(Of String)
-        Dim nada As Action(Of Form) = Sub(janela)
-                                      End Sub
-        Return Responder(acao, {CObj(nada)}.Concat(respostas).ToArray()).Skip(1).ToList()
-    End Function
-
     <Fact>
     Public Sub Desencarnados_inclui_edita_imprime_reabre_e_exclui()
         AbrirBruno()
@@ -43,7 +36,7 @@ Public Class ParentesTestes
         Dim vistos = Abrir(Of Form3)(Function() Forms.Form1.Btn_Desencarnados,
             Sub(f)
                 nome = f.lblnome.Text
-                recusa = Sobre(Sub() f.btn_salvar.PerformClick(), DialogResult.OK)
+                recusa = ResponderSobre(Sub() f.btn_salvar.PerformClick(), DialogResult.OK)
                 f.txt_nome.Text = "José" : f.cb_afinidade.SelectedIndex = 0 : f.chk_listar.Checked = True
                 f.btn_salvar.PerformClick()
                 f.txt_nome.Text = "Maria" : f.cb_afinidade.SelectedIndex = 1
@@ -52,7 +45,7 @@ Public Class ParentesTestes
                 f.btn_editar.PerformClick()
                 f.txt_nome.Text = "José Souza"
                 f.btn_salvar.PerformClick()
-                relatorio = Sobre(Sub() f.btn_imprimir.PerformClick(),
+                relatorio = ResponderSobre(Sub() f.btn_imprimir.PerformClick(),
                                   CType(Sub(r)
                                             relatorioTexto = Forms.Form2.CrystalReportViewer1.Text
                                             r.Close()
@@ -75,7 +68,7 @@ Public Class ParentesTestes
                 lista = String.Join(";", f.dgvDesencarnados.Rows.Cast(Of DataGridViewRow).Select(Function(l) $"{l.Cells(0).Value} {l.Cells(1).Value} {l.Cells(3).Value} {l.Cells(4).Value}"))
                 contagem = f.lblrecord.Text
                 f.dgvDesencarnados.CurrentCell = f.dgvDesencarnados(1, 1)
-                Sobre(Sub() f.btn_excluir.PerformClick(), DialogResult.Yes)
+                ResponderSobre(Sub() f.btn_excluir.PerformClick(), DialogResult.Yes)
             End Sub)
         Assert.Equal("1 José Souza Pai True;2 Maria Mãe False", lista)
         Assert.Equal("[Total : 2 registros]", contagem)
@@ -88,7 +81,7 @@ Public Class ParentesTestes
         Dim recusa As List(Of String) = Nothing
         Dim vistos = Abrir(Of FrmDependente)(Function() Forms.Form1.Button1,
             Sub(f)
-                recusa = Sobre(Sub() f.btn_salvar.PerformClick(), DialogResult.OK)
+                recusa = ResponderSobre(Sub() f.btn_salvar.PerformClick(), DialogResult.OK)
                 f.txt_nome.Text = "Carla" : f.cb_afinidade.SelectedIndex = 2 : f.chk_prece.Checked = True : f.chk_irradiacao.Checked = True
                 f.btn_salvar.PerformClick()
                 f.txt_nome.Text = "Davi" : f.chk_cura.Checked = True : f.chk_irradiacao.Checked = True
@@ -109,7 +102,7 @@ Public Class ParentesTestes
                 nome = f.lblnome.Text
                 lista = String.Join(";", f.dgvDependente.Rows.Cast(Of DataGridViewRow).Select(Function(l) String.Join(" ", l.Cells.Cast(Of DataGridViewCell).Select(Function(c) c.Value))))
                 f.dgvDependente.CurrentCell = f.dgvDependente(1, 0)
-                Sobre(Sub() f.btn_excluir.PerformClick(), DialogResult.Yes)
+                ResponderSobre(Sub() f.btn_excluir.PerformClick(), DialogResult.Yes)
             End Sub)
         Assert.Equal("BRUNO", nome)
         Assert.Equal("1 Carla 3 Filho(a) True False True;2 Davi Lima   False True True", lista)

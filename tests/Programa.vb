@@ -114,18 +114,23 @@ Public Module Programa
         Return If(campo Is Nothing, janela.Text, CStr(campo.GetValue(janela)))
     End Function
 
+    ''' <summary>
+    ''' Disposes the program's default forms. My.Forms is kept per thread, so it runs on the
+    ''' program's thread.
+    ''' </summary>
+    Private Sub FecharFormularios()
+        For Each campo In Forms.GetType().GetFields()
+            Dim janela = TryCast(campo.GetValue(Forms), Form)
+            If janela IsNot Nothing Then
+                janela.Dispose()
+                campo.SetValue(Forms, Nothing)
+            End If
+        Next
+    End Sub
+
     ''' <summary>A new database from the shipped schema, no settings file, and no form open.</summary>
     Public Sub NovoBanco()
-        ' My.Forms is kept per thread, so the program's forms are the ones of its own thread.
-        NaInterface(Sub()
-                        For Each campo In Forms.GetType().GetFields()
-                            Dim janela = TryCast(campo.GetValue(Forms), Form)
-                            If janela IsNot Nothing Then
-                                janela.Dispose()
-                                campo.SetValue(Forms, Nothing)
-                            End If
-                        Next
-                    End Sub)
+        NaInterface(AddressOf FecharFormularios)
         modDataBase.Conn?.Close()
         For Each arquivo In deixados
             IO.File.Delete(Pasta & arquivo)
@@ -157,6 +162,65 @@ Public Module Programa
             End Using
         End Using
         Return linhas
+    End Function
+
+    ''' <summary>
+    ''' Starts the program again on the same files, as a new run does: new forms, no one logged in
+    ''' and no settings held in memory; Form1 is shown and its dialogs answered in turn.
+    ''' </summary>
+    Public Function Reiniciar(ParamArray respostas As Object()) As List(Of String)
+        Dim vistos As List(Of String) = Nothing
+        NaInterface(Sub()
+                        FecharFormularios()
+                        modDataBase.Conn?.Close()
+                        nmusuario = ""
+                        buscadinamica = 0
+                        MostraIdade = False
+                        CorDestaque = ""
+                        vistos = Responder(Sub() Forms.Form1.Show(), respostas)
+                    End Sub)
+        Return vistos
+    End Function
+
+    ''' <summary>
+    ''' Answers the dialogs that acao opens over a modal window that stays open: Mono's timer does
+    ''' not tick inside its own Tick, so the Responder that opened that window cannot answer them.
+    ''' </summary>
+    Public Function ResponderSobre(acao As Action, ParamArray respostas As Object()) As List(Of String)
+        Dim nada As Action(Of Form) = Sub(janela)
+                                      End Sub
+        Return Responder(acao, {CObj(nada)}.Concat(respostas).ToArray()).Skip(1).ToList()
+    End Function
+
+    ''' <summary>Raises a control's event as the mouse does (OnCellClick, OnDoubleClick…).</summary>
+    Public Sub Disparar(controle As Control, evento As String, e As EventArgs)
+        controle.GetType().GetMethod(evento, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(controle, {e})
+    End Sub
+
+    ''' <summary>A click on a grid cell: it becomes current, then the grid's click events follow in order.</summary>
+    Public Sub Clicar(grade As DataGridView, linha As Integer, Optional coluna As Integer = 0)
+        grade.CurrentCell = grade(coluna, linha)
+        Disparar(grade, "OnCellClick", New DataGridViewCellEventArgs(coluna, linha))
+        Disparar(grade, "OnCellContentClick", New DataGridViewCellEventArgs(coluna, linha))
+        Disparar(grade, "OnCellMouseClick", New DataGridViewCellMouseEventArgs(coluna, linha, 0, 0, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)))
+        Disparar(grade, "OnClick", EventArgs.Empty)
+    End Sub
+
+    ''' <summary>A double click on a grid row.</summary>
+    Public Sub DuploClique(grade As DataGridView, linha As Integer)
+        grade.CurrentCell = grade(0, linha)
+        Disparar(grade, "OnDoubleClick", EventArgs.Empty)
+    End Sub
+
+    ''' <summary>Atualizar, a click on Form1's first person, then the tab aba.</summary>
+    Public Sub AbrirFicha(aba As TabPage)
+        Forms.Form1.btnAtualizar.PerformClick()
+        Clicar(Forms.Form1.dgvDados, 0)
+        Forms.Form1.TabControl1.SelectedTab = aba
+    End Sub
+
+    Public Function Coluna(grade As DataGridView, indice As Integer) As Object()
+        Return grade.Rows.Cast(Of DataGridViewRow).Select(Function(l) l.Cells(indice).Value).ToArray()
     End Function
 
     ''' <summary>Answers LoginForm1 with a user and password.</summary>

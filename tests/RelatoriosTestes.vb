@@ -40,27 +40,32 @@ Public Class RelatoriosTestes
 
     <Fact>
     Public Sub Imprimir_da_ficha()
-        Assert.Equal({"Relatório: " & LocalBanco & "Ficha.rpt", DaAna, "Parâmetros:", "  pimagem = " & caminhoImagens}, DaFicha(Function(f) f.TabPage2, Function(f) f.Button8))
+        Dim linhas = DaFicha(Function(f) f.TabPage2, Function(f) f.Button8)
+        Assert.Equal({"Relatório: " & LocalBanco & "Ficha.rpt", DaAna, "Parâmetros:", "  pimagem = " & caminhoImagens}, linhas)
     End Sub
 
     <Fact>
     Public Sub Tratamento()
-        Assert.Equal({"Relatório: " & LocalBanco & "Tratamento.rpt", DaAna}, DaFicha(Function(f) f.TabPage5, Function(f) f.Button11).Take(2))
+        Dim linhas = DaFicha(Function(f) f.TabPage5, Function(f) f.Button11).Take(2)
+        Assert.Equal({"Relatório: " & LocalBanco & "Tratamento.rpt", DaAna}, linhas)
     End Sub
 
     <Fact>
     Public Sub Ficha_avaliacao()
-        Assert.Equal({"Relatório: " & LocalBanco & "FichaAvaliacao.rpt", DaAna, "Parâmetros:", "  pimagem = " & caminhoImagens}, DaFicha(Function(f) f.TabPage5, Function(f) f.Btn_FichaAval))
+        Dim linhas = DaFicha(Function(f) f.TabPage5, Function(f) f.Btn_FichaAval)
+        Assert.Equal({"Relatório: " & LocalBanco & "FichaAvaliacao.rpt", DaAna, "Parâmetros:", "  pimagem = " & caminhoImagens}, linhas)
     End Sub
 
     <Fact>
     Public Sub Prontuario()
-        Assert.Equal({"Relatório: " & LocalBanco & "Prontuario.rpt", DaAna, "Parâmetros:", "  destaque = preto"}, DaFicha(Function(f) f.TabPage5, Function(f) f.btn_prontuario))
+        Dim linhas = DaFicha(Function(f) f.TabPage5, Function(f) f.btn_prontuario)
+        Assert.Equal({"Relatório: " & LocalBanco & "Prontuario.rpt", DaAna, "Parâmetros:", "  destaque = preto"}, linhas)
     End Sub
 
     <Fact>
     Public Sub Imprimir_da_presenca()
-        Assert.Equal({"Relatório: " & LocalBanco & "Presenca.rpt", DaAna}, DaFicha(Function(f) f.TabPage4, Function(f) f.btn_ImpP).Take(2))
+        Dim linhas = DaFicha(Function(f) f.TabPage4, Function(f) f.btn_ImpP).Take(2)
+        Assert.Equal({"Relatório: " & LocalBanco & "Presenca.rpt", DaAna}, linhas)
     End Sub
 
     <Fact>

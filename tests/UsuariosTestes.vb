@@ -1,33 +1,8 @@
 Public Class UsuariosTestes
 
-    ''' <summary>
-    ''' Starts the program again on the same database, as a new run does: the forms are made anew,
-    ''' no one is logged in, Form1 is shown and its dialogs answered. Returns the messages seen.
-    ''' </summary>
-    Private Shared Function Reabrir(ParamArray respostas As Object()) As List(Of String)
-        Dim vistos As List(Of String) = Nothing
-        NaInterface(Sub()
-                        For Each campo In Forms.GetType().GetFields()
-                            Dim janela = TryCast(campo.GetValue(Forms), Form)
-                            If janela IsNot Nothing Then
-                                janela.Dispose()
-                                campo.SetValue(Forms, Nothing)
-                            End If
-                        Next
-                        nmusuario = ""
-                        vistos = Responder(Sub() Forms.Form1.Show(), respostas)
-                    End Sub)
-        Return vistos
-    End Function
-
-    ''' <summary>
-    ''' Clicks a button of the open dialog and answers the message it shows; the dialog is left
-    ''' alone. Mono's timer does not tick inside its own Tick, so the Responder that opened the
-    ''' dialog cannot answer it. Returns the message text ("" when none).
-    ''' </summary>
+    ''' <summary>Clicks a button of the open dialog and answers the message it shows ("" when none).</summary>
     Private Shared Function Clicar(botao As Button, Optional resposta As DialogResult = DialogResult.OK) As String
-        Dim vistos = Responder(Sub() botao.PerformClick(), CType(Sub(dialogo) dialogo.Tag = Nothing, Action(Of Form)), resposta)
-        Return String.Join("|", vistos.Skip(1))
+        Return String.Join("|", ResponderSobre(Sub() botao.PerformClick(), resposta))
     End Function
 
     ''' <summary>Answers LoginForm1 with a user, trying each password in turn.</summary>
@@ -99,7 +74,7 @@ Public Class UsuariosTestes
                       "Tem certeza que deseja excluir o usuário maria?", "[Total : 2 registros]"}, linhas)
         Assert.Equal(2L, Consultar("SELECT COUNT(*) FROM usuario")(0)(0))
 
-        Reabrir(Login("joao", "s1"), DialogResult.OK)
+        Reiniciar(Login("joao", "s1"), DialogResult.OK)
         NaInterface(Sub()
                         Assert.Equal("joao", nmusuario)
                         Assert.False(Forms.Form1.ConfiguraçõesToolStripMenuItem.Visible)
@@ -143,7 +118,7 @@ Public Class UsuariosTestes
         Assert.Equal({"Senha atual incorreta.", "A nova senha e a confirmação não conferem.", "Senha alterada com sucesso."}, mensagens)
 
         mensagens.Clear()
-        Reabrir(Entrar(mensagens, "admin", "admin", "nova"), DialogResult.OK)
+        Reiniciar(Entrar(mensagens, "admin", "admin", "nova"), DialogResult.OK)
         Assert.Equal({"Usuário ou senha inválidos.", ""}, mensagens)
         Assert.Equal("admin", nmusuario)
     End Sub
