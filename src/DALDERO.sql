@@ -41,7 +41,7 @@ CREATE TABLE agenda (
     fl_comparecimento YESNO DEFAULT 0);
 
 -- tp_usuario: 1 administrador, 0 usuário. tx_senha holds the password as Criptografar gives it.
-CREATE TABLE usuario (nm_usuario TEXT COLLATE NOCASE PRIMARY KEY, tx_senha TEXT, tp_usuario LONG DEFAULT 0);
+CREATE TABLE usuario (nm_usuario TEXT PRIMARY KEY, tx_senha TEXT, tp_usuario LONG DEFAULT 0);
 
 INSERT INTO afinidade (ds_afinidade) VALUES ('Pai'), ('Mãe'), ('Filho(a)'), ('Irmão(ã)'),
     ('Avô/Avó'), ('Cônjuge'), ('Amigo(a)'), ('Outro');
