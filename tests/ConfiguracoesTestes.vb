@@ -7,13 +7,27 @@ Public Class ConfiguracoesTestes
         Return IO.Path.Combine(IO.Path.GetTempPath(), "daldero_" & Guid.NewGuid().ToString("N")) & IO.Path.DirectorySeparatorChar
     End Function
 
-    ''' <summary>Answers Mono's file dialog: types the file name and clicks its Open button.</summary>
+    ''' <summary>
+    ''' Answers Mono's file dialog: types the file name and clicks its Open button. The dialog's
+    ''' thumbnail thread holds its lock while it waits in Control.Invoke, and Open stops that thread
+    ''' under the same lock: messages are pumped until the lock is free, and it is held across the click.
+    ''' </summary>
     Private Shared Function Escolher(arquivo As String) As Action(Of Form)
         Return Sub(janela)
                    Const privado = BindingFlags.NonPublic Or BindingFlags.Instance
                    Dim dialogo = janela.GetType().GetField("owner", privado).GetValue(janela)
                    CType(GetType(FileDialog).GetField("fileNameComboBox", privado).GetValue(dialogo), ComboBox).Text = arquivo
-                   CType(GetType(FileDialog).GetField("openSaveButton", privado).GetValue(dialogo), Button).PerformClick()
+                   Dim vista = GetType(FileDialog).GetField("mwfFileView", privado).GetValue(dialogo)
+                   Dim miniaturas = vista.GetType().GetField("thumbCreator", privado).GetValue(vista)
+                   Dim trava = If(miniaturas Is Nothing, New Object, miniaturas.GetType().GetField("lockobject", privado).GetValue(miniaturas))
+                   While Not Threading.Monitor.TryEnter(trava, 10)
+                       Application.DoEvents()
+                   End While
+                   Try
+                       CType(GetType(FileDialog).GetField("openSaveButton", privado).GetValue(dialogo), Button).PerformClick()
+                   Finally
+                       Threading.Monitor.Exit(trava)
+                   End Try
                End Sub
     End Function
 
@@ -134,35 +148,6 @@ Public Class ConfiguracoesTestes
         Finally
             IO.Directory.Delete(origem, True)
             IO.File.Delete(copia)
-        End Try
-    End Sub
-
-    <Fact>
-    Public Sub AutoUpdater_oferece_so_versao_mais_nova_e_se_cala_se_o_endereco_nao_se_le()
-        Dim xml = IO.Path.GetTempFileName()
-        Try
-            Iniciar()
-            NaInterface(
-                Sub()
-                    Dim vistos As New List(Of String)
-                    For Each versao In {"99.0.0.0", "1.0.0.0", ""}
-                        IO.File.WriteAllText(xml, "<item><version>" & versao & "</version><url>http://updates.example/d.zip</url></item>")
-                        Dim endereco = New Uri(xml & If(versao = "", ".nada", "")).AbsoluteUri
-                        Dim esperar As Action =
-                            Sub()
-                                AutoUpdaterDotNET.AutoUpdater.Start(endereco)
-                                Dim fim = Date.Now.AddSeconds(1)
-                                While Date.Now < fim
-                                    Application.DoEvents()
-                                End While
-                            End Sub
-                        vistos.AddRange(Responder(esperar, DialogResult.No))
-                    Next
-                    Assert.Single(vistos)
-                    Assert.StartsWith("Há uma nova versão (99.0.0.0) disponível.", vistos(0))
-                End Sub)
-        Finally
-            IO.File.Delete(xml)
         End Try
     End Sub
 

@@ -58,7 +58,7 @@ Public Module Programa
     ''' </summary>
     Public ReadOnly Pasta As String = PrepararPasta()
 
-    Private ReadOnly deixados As String() = {"DALDERO.accdb", "CEPS.accdb", "DALDERO_config.ini", "AutoUpdater.skip"}
+    Private ReadOnly deixados As String() = {"DALDERO.accdb", "CEPS.accdb", "DALDERO_config.ini"}
 
     Private Function PrepararPasta() As String
         Dim programa = modDataBase.MyPath(Application.StartupPath)
