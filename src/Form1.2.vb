@@ -13,7 +13,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles Me.Load
-        Dim appSingleInstanceMutex As New System.Threading.Mutex(False, "SINGLE_INSTANCE_APP_MUTEX")
+        Static appSingleInstanceMutex As New System.Threading.Mutex(False, "SINGLE_INSTANCE_APP_MUTEX")
         'This does the trick in checking the single run
         If Not appSingleInstanceMutex.WaitOne(0, False) Then
             appSingleInstanceMutex.Close()
@@ -131,7 +131,10 @@ Partial Public Class Form1
         End Try
 
         LoginForm1.ShowDialog()
-        If nmusuario = "" Then Application.Exit()
+        If nmusuario = "" Then
+            Application.Exit()
+            Exit Sub
+        End If
         If tpusuario = 0 Then
             Me.ConfiguraçõesToolStripMenuItem.Visible = False
         End If

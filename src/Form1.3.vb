@@ -40,8 +40,6 @@ Partial Public Class Form1
         End If
 
 
-        Me.btnSalvar.Enabled = False
-
         If vNOVO = True Then 'NOVO
 
             strSQL = "INSERT INTO cadastro( nm_nome, nm_nome_l, NM_MAE," _
@@ -89,7 +87,8 @@ Partial Public Class Form1
                 & " WHERE id_cadastro = " & CInt(Me.lblId_cadastro.Text) & ""
 
         End If
-        Call ExecutaSQL(strSQL)
+        If Not ExecutaSQL(strSQL) Then Exit Sub
+        Me.btnSalvar.Enabled = False
 
         MessageBox.Show("Registros Atualizados com Sucesso.", "Atualização", MessageBoxButtons.OK, MessageBoxIcon.Information)
         If Conn.State = 1 Then Conn.Close()
@@ -119,7 +118,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub ExecutaSQL(ByVal Sql As String)
+    Private Function ExecutaSQL(ByVal Sql As String) As Boolean
         Cmd = New OleDbCommand()
         If Conn.State = 0 Then Conn.Open()
         Try
@@ -130,10 +129,12 @@ Partial Public Class Form1
                 .ExecuteNonQuery()
                 .Dispose()
             End With
+            Return True
         Catch ex As Exception
             MsgBox("Error Update: " & ex.Message)
+            Return False
         End Try
-    End Sub
+    End Function
 
     Private Function SqlTexto(ByVal texto As String, Optional ByVal aspa As String = """") As String
         Return Replace(texto, aspa, aspa & aspa)
@@ -160,7 +161,9 @@ Partial Public Class Form1
 
             If File.Exists(novoNomeArquivo) Then
                 If LCase(caminhoImagens & nArquivo) <> LCase(novoNomeArquivo) Then
+                    If File.Exists(caminhoImagens & nArquivo) Then nArquivo = Format(Now, "yyyyMMddHHmmss") & "_" & nArquivo
                     File.Copy(novoNomeArquivo, caminhoImagens & nArquivo, True)
+                    ObtemArquivoImagens = nArquivo
                 End If
             End If
 
@@ -207,7 +210,7 @@ Partial Public Class Form1
             If File.Exists(caminhoImagens & PicName.ToString) Then
 
                 streamPic = File.OpenRead(caminhoImagens & PicName.ToString)
-                Dim picC As System.Drawing.Image = System.Drawing.Image.FromStream(streamPic)
+                Dim picC As System.Drawing.Image = New System.Drawing.Bitmap(System.Drawing.Image.FromStream(streamPic))
                 picImagem.Image = picC
 
                 originalNomeImagem = caminhoImagens & PicName.ToString
@@ -216,7 +219,7 @@ Partial Public Class Form1
             Else
 
                 streamPic = File.OpenRead(caminhoImagens & "people.png")
-                Dim picC As System.Drawing.Image = System.Drawing.Image.FromStream(streamPic)
+                Dim picC As System.Drawing.Image = New System.Drawing.Bitmap(System.Drawing.Image.FromStream(streamPic))
                 picImagem.Image = picC
 
                 originalNomeImagem = ""
@@ -227,7 +230,7 @@ Partial Public Class Form1
         Else
 
             streamPic = File.OpenRead(caminhoImagens & "people.png")
-            Dim picC As System.Drawing.Image = System.Drawing.Image.FromStream(streamPic)
+            Dim picC As System.Drawing.Image = New System.Drawing.Bitmap(System.Drawing.Image.FromStream(streamPic))
             picImagem.Image = picC
             originalNomeImagem = ""
             novoNomeArquivo = ""

@@ -157,11 +157,13 @@ Partial Public Class Form1
         Catch ex As Exception
             ' The catch doubles as the boundary check. Stepping past the first or last row throws
             ' on Rows(index) while the current row stays at the end, so the matching message is
-            ' shown.
+            ' shown. Any other error is shown as it comes.
             If dgvDados.CurrentRow.Index = 0 Then
                 MessageBox.Show("Chegamos à primeira ficha.")
             ElseIf dgvDados.CurrentRow.Index = dgvDados.Rows.Count - 1 Then
                 MessageBox.Show("Chegamos à última ficha.")
+            Else
+                MessageBox.Show(ex.Message)
             End If
         End Try
 
@@ -213,7 +215,10 @@ Partial Public Class Form1
         MessageBoxIcon.Exclamation)
             ' The DialogResult is kept as the text of its numeric code. DialogResult.No and vbNo
             ' are both 7, so the comparison holds.
-            If resultm = vbNo Then Exit Sub
+            If resultm = vbNo Then
+                btnDeletar.Enabled = True
+                Exit Sub
+            End If
 
             ' Rows that reference the record are deleted first and cadastro last, so no presenca,
             ' tratamento, desencarnados or dependente row is left pointing at a missing record.
@@ -384,12 +389,13 @@ Partial Public Class Form1
             If dados.HasRows Then
                 Do While dados.Read
                     CBTrat.Items.Add(dados.Item("id_tratamento").ToString)
-                    CBTrat.SelectedIndex = CBTrat.SelectedItem
+                    CBTrat.SelectedIndex = CBTrat.Items.Count - 1
                 Loop
             Else
                 ' A person with no treatment cannot receive an attendance, so the list stays empty
                 ' and the method stops here.
                 MessageBox.Show("Para inserir uma presença, é necessário ter um tratamento em andamento.")
+                dados.Close()
                 Exit Sub
             End If
             dados.Close()
@@ -435,10 +441,6 @@ Partial Public Class Form1
             MessageBox.Show("Nenhuma atividade presencial preenchida.", "Registrar Presença")
             Exit Sub
         End If
-        btn_salvarP.Enabled = False
-        btn_cancelarP.Enabled = False
-        btn_cancelarP.Visible = False
-
         Try
             Dim sSQL As String
             ' Text padded by FORMAT converts back to its number, so "00042" becomes 42.
@@ -467,10 +469,14 @@ Partial Public Class Form1
                     " And id_cadastro = " & dgvDados.Item(0, dgvDados.CurrentRow.Index).Value &
                     " And id_tratamento = " & dgvpresenca.Item(1, dgvpresenca.CurrentRow.Index).Value
             End If
-            ExecutaSQL(sSQL)
+            If Not ExecutaSQL(sSQL) Then Exit Sub
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+            Exit Sub
         End Try
+        btn_salvarP.Enabled = False
+        btn_cancelarP.Enabled = False
+        btn_cancelarP.Visible = False
 
         CBTrat.Items.Clear()
         dtp_presenca.Value = Date.Today
@@ -508,6 +514,7 @@ Partial Public Class Form1
                 retorno = dados.Item("presenca") + 1
             End If
         Loop
+        dados.Close()
         Return retorno
 
     End Function
@@ -535,7 +542,10 @@ Partial Public Class Form1
         "Excluir registro de presença",
         MessageBoxButtons.YesNo,
         MessageBoxIcon.Exclamation)
-            If resultm = vbNo Then Exit Sub
+            If resultm = vbNo Then
+                btnDeletarP.Enabled = True
+                Exit Sub
+            End If
 
             ' The attendance number alone does not identify a row, because it repeats across
             ' treatments, so person and treatment are part of the key.

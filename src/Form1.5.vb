@@ -159,12 +159,26 @@ Partial Public Class Form1
                         Else
                             m = MessageBox.Show(Me, "Existe agendamento para avaliação no dia " & cfr("dt_agenda") & ".  Reagendar para o dia " & Format(dtp_retornoAv2.Value, "dd/MM/yyyy") & "?", "Agendar avaliação", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation)
                             If CDbl(m) = vbYes Then
-                                strSQL = "UPDATE agenda set dt_agenda = """ & Format(dtp_retornoAv2.Value, "dd/MM/yyyy") & """ WHERE ucase(NM_NOME)='" & lbl_nomeT.Text.ToUpper.Replace("'", "''") & "'"
+                                strSQL = "UPDATE agenda set dt_agenda = """ & Format(dtp_retornoAv2.Value, "dd/MM/yyyy") & """ WHERE ucase(NM_NOME)='" & lbl_nomeT.Text.ToUpper.Replace("'", "''") & "' And fl_comparecimento=false"
                                 ExecutaSQL(strSQL)
                             End If
                         End If
                     End If
                 End While
+                If Not cfr.HasRows Then
+                    m = MessageBox.Show(Me, "Agendar avaliação para o dia " & Format(dtp_retornoAv2.Value, "dd/MM/yyyy") & "?", "Agendar avaliação", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation)
+                    If CDbl(m) = vbYes Then
+                        Cmd = New OleDbCommand
+                        If Conn.State = ConnectionState.Closed Then Conn.Open()
+                        Cmd.Connection = Conn
+                        Cmd.CommandText = "INSERT INTO agenda (nm_nome, dt_agenda, fl_comparecimento) VALUES (?, ?, ?)"
+                        Cmd.Parameters.AddWithValue("@nm_nome", lbl_nomeT.Text.ToUpper)
+                        Cmd.Parameters.AddWithValue("@dt_agenda", dtp_retornoAv2.Value.Date)
+                        Cmd.Parameters.AddWithValue("@fl_comparecimento", False)
+                        Cmd.ExecuteNonQuery()
+                    End If
+                End If
+                cfr.Close()
             End If
 
             dgvTratamento.Rows.Clear()

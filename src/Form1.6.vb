@@ -144,6 +144,7 @@ Partial Public Class Form1
             atualizaNome.Parameters.AddWithValue("@id_cadastro", Read_Cmd("id_cadastro"))
             atualizaNome.ExecuteNonQuery()
         Loop
+        Read_Cmd.Close()
         atualizaNome.Dispose()
     End Sub
 

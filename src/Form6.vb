@@ -1,7 +1,8 @@
 ''' <summary>
 ''' The agenda of evaluations in date order. A name goes in with or without a date; the
 ''' Compareceu checkbox is saved at once. The entries not yet attended are the ones the treatment
-''' save (btnSalvarT_Click in Form1) looks up by name to propose or move a review date.
+''' save (btnSalvarT_Click in Form1) looks up by name to propose or move a review date; with none,
+''' it proposes a new entry.
 ''' </summary>
 Public Class Form6
 

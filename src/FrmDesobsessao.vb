@@ -114,13 +114,13 @@ Public Class FrmDesobsessao
     End Sub
     Private Sub dgvDesobsessao_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgvDesobsessao.CellClick
         Try
-            ' Only column 6 toggles. The new value is written to the database at once, keyed by
-            ' the ids in cells 0 and 1 of the current row.
-            If dgvDesobsessao.CurrentCell.ColumnIndex = 6 Then
+            ' Only a cell of column 6 toggles; a header click comes with row -1. The new value is
+            ' written to the database at once, keyed by the ids in cells 0 and 1 of the current row.
+            If e.RowIndex >= 0 And e.ColumnIndex = 6 Then
                 dgvDesobsessao.CurrentCell.Value = Not (dgvDesobsessao.CurrentCell.Value)
 
                 strSQL = "UPDATE desencarnados SET  [fl_listar]=" & dgvDesobsessao.CurrentCell.Value & " WHERE id_cadastro = " & dgvDesobsessao.Item(0, dgvDesobsessao.CurrentRow.Index).Value & " And " & " id_desenc=" & dgvDesobsessao.Item(1, dgvDesobsessao.CurrentRow.Index).Value
-                ExecutaSQL(strSQL)
+                If Not ExecutaSQL(strSQL) Then dgvDesobsessao.CurrentCell.Value = Not (dgvDesobsessao.CurrentCell.Value)
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message)
@@ -140,7 +140,7 @@ Public Class FrmDesobsessao
         If txt_busca.Text <> "" Then
             ' The formula keeps the grid's date rule and adds fl_listar, so only ticked relatives
             ' print.
-            Form2.CrystalReportViewer1.SelectionFormula = "{TRATAMENTO.DT_NOVA_AVALIACAO}>=CurrentDate And {DESENCARNADOS.fl_listar}=true and {CADASTRO.nm_nome} Like '*" & txt_busca.Text & "*'"
+            Form2.CrystalReportViewer1.SelectionFormula = "{TRATAMENTO.DT_NOVA_AVALIACAO}>=CurrentDate And {DESENCARNADOS.fl_listar}=true and {CADASTRO.nm_nome_l} Like '*" & Limpa_Texto(txt_busca.Text.ToUpper) & "*'"
         Else
             Form2.CrystalReportViewer1.SelectionFormula = "{TRATAMENTO.DT_NOVA_AVALIACAO}>=CurrentDate And {DESENCARNADOS.fl_listar}=true"
         End If

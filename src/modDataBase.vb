@@ -66,7 +66,7 @@ Module modDataBase
         Dim j As Integer
         Dim d As Integer
         Dim temp As Integer
-        Dim cpfs(8) As String
+        Dim cpfs(9) As String
         cpfs(0) = "111.111.111-11"
         cpfs(1) = "222.222.222-22"
         cpfs(2) = "333.333.333-33"
@@ -76,6 +76,7 @@ Module modDataBase
         cpfs(6) = "777.777.777-77"
         cpfs(7) = "888.888.888-88"
         cpfs(8) = "999.999.999-99"
+        cpfs(9) = "000.000.000-00"
 
         CPF = CPF.Trim()
         For i = 0 To cpfs.Length - 1
@@ -117,8 +118,8 @@ Module modDataBase
     Public Sub gravaArquivoini()
         Dim arquivoini As String = nomeArquivoINI()
 
-        If CInt(Form5.txt_qtd.Text) >= 0 Then
-            buscadinamica = CInt(Form5.txt_qtd.Text)
+        If Val(Form5.txt_qtd.Text) >= 0 Then
+            buscadinamica = Val(Form5.txt_qtd.Text)
         Else
             buscadinamica = 0
 
@@ -128,16 +129,19 @@ Module modDataBase
         Else
             LocalBanco = caminhoDados
         End If
+        If Right(LocalBanco, 1) <> IO.Path.DirectorySeparatorChar Then LocalBanco &= IO.Path.DirectorySeparatorChar
         If Form5.txt_localCEPS.Text <> "" Then
             LocalCEPS = Form5.txt_localCEPS.Text
         Else
             LocalCEPS = caminhoDados
         End If
+        If Right(LocalCEPS, 1) <> IO.Path.DirectorySeparatorChar Then LocalCEPS &= IO.Path.DirectorySeparatorChar
         If Form5.txt_localbackup.Text <> "" Then
             LocalBackup = Form5.txt_localbackup.Text
         Else
             LocalBackup = "C:\DALDEROBackup\"
         End If
+        If Right(LocalBackup, 1) <> IO.Path.DirectorySeparatorChar Then LocalBackup &= IO.Path.DirectorySeparatorChar
         If Form5.chk_idade.Checked Then
             MostraIdade = True
         Else
@@ -160,7 +164,7 @@ Module modDataBase
     End Sub
 
 #End Region
-    Public Sub ExecutaSQL(ByVal Sql As String)
+    Public Function ExecutaSQL(ByVal Sql As String) As Boolean
         Cmd = New OleDb.OleDbCommand
 
         If Conn.State = ConnectionState.Closed Then
@@ -176,12 +180,12 @@ Module modDataBase
                 .Dispose()
 
             End With
-
+            Return True
         Catch ex As Exception
             MsgBox("Error Update: " & ex.Message)
-
+            Return False
         End Try
-    End Sub
+    End Function
     Public sal As Byte() = Encoding.ASCII.GetBytes("SALT_PLACEHOLDER")
     Public Function Criptografar(ByVal mensagem As String)
         Dim senha As String = "ENCRYPTION_PASSWORD_PLACEHOLDER"
@@ -278,14 +282,15 @@ Module modDataBase
                 anos -= 1
                 meses += 12
                 If dias < 0 Then
-                    Dim qnt_dias = Date.DaysInMonth(dataNascimento.Year, dataNascimento.Month)
+                    meses -= 1
+                    Dim qnt_dias = Math.Max(Date.DaysInMonth(dataAtual.AddMonths(-1).Year, dataAtual.AddMonths(-1).Month), dataNascimento.Day)
                     dias += qnt_dias
                 End If
             End If
 
             If dias < 0 Then
                 meses -= 1
-                Dim qnt_dias = Date.DaysInMonth(dataNascimento.Year, dataNascimento.Month)
+                Dim qnt_dias = Math.Max(Date.DaysInMonth(dataAtual.AddMonths(-1).Year, dataAtual.AddMonths(-1).Month), dataNascimento.Day)
                 dias = qnt_dias - dataNascimento.Day + dataAtual.Day
             End If
 

@@ -85,8 +85,11 @@ Public Class AtividadesTestes
                 f.btn_sair.PerformClick()
             End Sub, Action(Of Form))))
 
-        Assert.Equal({"Registros Atualizados com Sucesso."}, SalvarTratamento(14))
-        Assert.True(CBool(Consultar("SELECT fl_comparecimento FROM agenda WHERE nm_nome = 'ANA LIMA'")(0)(0)))
+        ' Attended: the next review is a new entry, and moving it leaves the attended one as it was.
+        Assert.Equal({"Agendar avaliação para o dia " & Date.Today.AddDays(14).ToString("dd/MM/yyyy") & "?", "Registros Atualizados com Sucesso."}, SalvarTratamento(14))
+        Assert.StartsWith("Existe agendamento para avaliação no dia " & Date.Today.AddDays(14).ToString("dd/MM/yyyy"), SalvarTratamento(21)(0))
+        Assert.Equal({New Object() {True, Date.Today.AddDays(7)}, New Object() {False, Date.Today.AddDays(21)}},
+                     Consultar("SELECT fl_comparecimento, dt_agenda FROM agenda WHERE nm_nome = 'ANA LIMA' ORDER BY id_agenda"))
     End Sub
 
     <Fact>

@@ -20,7 +20,7 @@ Public Class CadastroTestes
     <Fact>
     Public Sub Abre_a_ficha_com_foto_idade_tratamentos_e_presencas()
         Iniciar()
-        Consultar("INSERT INTO cadastro (nm_nome, nm_nome_l, dt_nascimento, nu_cpf, cd_sexo, nm_foto) VALUES ('Ana', 'ANA', '1990-05-02 00:00:00', '529.982.247-25', 3, 'ana.png'), ('Bia', 'BIA', NULL, NULL, 0, '')")
+        Consultar("INSERT INTO cadastro (nm_nome, nm_nome_l, dt_nascimento, nu_cpf, cd_sexo, nm_foto) VALUES ('Ana', 'ANA', '1990-05-02 00:00:00', '529.982.247-25', 3, 'ana.png'), ('Bia', 'BIA', '" & Date.Today.AddYears(-30).AddDays(1).ToString("yyyy-MM-dd") & " 00:00:00', NULL, 0, '')")
         Consultar("INSERT INTO tratamento (id_cadastro, id_tratamento) VALUES (1, 1)")
         Consultar("INSERT INTO presenca (id_cadastro, id_tratamento, id_presenca) VALUES (1, 1, 1)")
         NaInterface(Sub()
@@ -36,6 +36,8 @@ Public Class CadastroTestes
             Assert.Equal({True, 2, 1, 1}, {f.GBIdade.Visible, f.picImagem.Image.Width, f.dgvTratamento.RowCount, f.dgvpresenca.RowCount})
             f.Button7.PerformClick()
             Assert.Equal({"Bia", 1, 0}, {f.txtnome.Text, f.picImagem.Image.Width, f.dgvTratamento.RowCount})
+            ' Birthday tomorrow: one month short of a year, never 12 months.
+            Assert.StartsWith("29 anos, 11 meses e ", f.Label16.Text)
             f.Button6.PerformClick()
             Assert.Equal("Ana", f.txtnome.Text)
         End Sub)

@@ -43,8 +43,10 @@ Public Class ConfiguracoesTestes
                 Sub(f)
                     opcoes = f
                     opcoes.txt_qtd.Text = "3"
+                    ' Folders typed without their last separator.
+                    opcoes.txt_localbanco.Text = Pasta.TrimEnd(IO.Path.DirectorySeparatorChar)
                     opcoes.txt_localCEPS.Text = backup
-                    opcoes.txt_localbackup.Text = backup
+                    opcoes.txt_localbackup.Text = backup.TrimEnd(IO.Path.DirectorySeparatorChar)
                     opcoes.chk_idade.Checked = True
                     opcoes.cbdestaque.Text = "azul"
                     opcoes.btn_ok.PerformClick()
@@ -64,10 +66,19 @@ Public Class ConfiguracoesTestes
                     form1.TabControl1.SelectedIndex = 1
                     Assert.True(form1.GBIdade.Visible)
                     Assert.Equal("azul", CorDestaque)
-                    Responder(Sub() form1.OpçõesToolStripMenuItem.PerformClick(), CType(Sub(f) f.Close(), Action(Of Form)))
+                    Responder(Sub() form1.OpçõesToolStripMenuItem.PerformClick(), CType(Sub(f)
+                                                                                           opcoes = f
+                                                                                           f.Close()
+                                                                                       End Sub, Action(Of Form)))
                     Assert.Equal({"3", Pasta, backup, backup, "True", "azul"},
                                  {opcoes.txt_qtd.Text, opcoes.txt_localbanco.Text, opcoes.txt_localCEPS.Text,
                                   opcoes.txt_localbackup.Text, opcoes.chk_idade.Checked.ToString(), opcoes.cbdestaque.Text})
+                    ' An emptied quantity saves as 0.
+                    Responder(Sub() form1.OpçõesToolStripMenuItem.PerformClick(), CType(Sub(f)
+                                                                                           CType(f, Form5).txt_qtd.Clear()
+                                                                                           CType(f, Form5).btn_ok.PerformClick()
+                                                                                       End Sub, Action(Of Form)))
+                    Assert.Equal(0, buscadinamica)
                     Assert.Empty(Responder(Sub() form1.Close()))
                 End Sub)
             Assert.True(IO.File.Exists(backup & "DALDERO_" & Date.Today.ToString("ddMMyyyy") & ".accdb"))
@@ -107,13 +118,17 @@ Public Class ConfiguracoesTestes
     Public Sub Foto_de_Procurar_vai_para_Imagens_volta_ao_reabrir_e_os_botoes_poem_o_marcador()
         Dim origem = Temporaria()
         Dim nome = "foto_" & Guid.NewGuid().ToString("N") & ".png"
-        Dim copia = Pasta & "Imagens/" & nome
+        Dim copia = Pasta & "Imagens/" & nome, guardada = ""
         Try
             IO.Directory.CreateDirectory(origem)
             Using foto As New Bitmap(7, 5)
                 foto.Save(origem & nome, Imaging.ImageFormat.Png)
             End Using
             Iniciar()
+            ' Another person's picture of the same name, which stays as it is.
+            Using outra As New Bitmap(3, 3)
+                outra.Save(copia, Imaging.ImageFormat.Png)
+            End Using
             NaInterface(
                 Sub()
                     Dim form1 = Forms.Form1
@@ -127,8 +142,9 @@ Public Class ConfiguracoesTestes
                             form1.txtnome.Text = "Maria"
                             form1.btnProcurar.PerformClick() : ver()
                             form1.btnSalvar.PerformClick() : ver()
-                            Assert.True(IO.File.Exists(copia))
-                            Assert.Equal(nome, Consultar("SELECT nm_foto FROM cadastro")(0)(0))
+                            guardada = Pasta & "Imagens/" & Consultar("SELECT nm_foto FROM cadastro")(0)(0)
+                            Assert.EndsWith("_" & nome, guardada)
+                            Assert.True(IO.File.Exists(guardada))
                             DuploClique(form1.dgvDados, 0) : ver()
                             form1.btnEditar.PerformClick()
                             form1.btncancelar.PerformClick() : ver()
@@ -143,7 +159,8 @@ Public Class ConfiguracoesTestes
                     Assert.Equal({marcador, foto, marcador, foto, marcador, marcador}, vistas)
                     Assert.Equal({"", "Registros Atualizados com Sucesso.", "Registros Atualizados com Sucesso."}, vistos)
                 End Sub)
-            Assert.False(IO.File.Exists(copia))
+            Assert.False(IO.File.Exists(guardada))
+            Assert.Equal(New Size(3, 3), Image.FromFile(copia).Size)
             Assert.Equal("", Consultar("SELECT nm_foto FROM cadastro")(0)(0))
         Finally
             IO.Directory.Delete(origem, True)

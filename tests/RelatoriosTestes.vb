@@ -110,7 +110,7 @@ Public Class RelatoriosTestes
                                   d.Close()
                               End Sub)
             End Sub, Action(Of Form))))
-        Assert.Equal({"Relatório: " & LocalBanco & "Desobsessao.rpt", "Fórmula de seleção: {TRATAMENTO.DT_NOVA_AVALIACAO}>=CurrentDate And {DESENCARNADOS.fl_listar}=true and {CADASTRO.nm_nome} Like '*bia*'"}, linhas.Take(2))
+        Assert.Equal({"Relatório: " & LocalBanco & "Desobsessao.rpt", "Fórmula de seleção: {TRATAMENTO.DT_NOVA_AVALIACAO}>=CurrentDate And {DESENCARNADOS.fl_listar}=true and {CADASTRO.nm_nome_l} Like '*BIA*'"}, linhas.Take(2))
     End Sub
 
 End Class

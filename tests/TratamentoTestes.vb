@@ -47,7 +47,7 @@ Public Class TratamentoTestes
     Public Sub Presenca_numerada_por_pessoa_e_tratamento_editada_e_excluida()
         Iniciar()
         Consultar("INSERT INTO cadastro (nm_nome, nm_nome_l) VALUES ('Ana', 'ANA'), ('Bia', 'BIA')")
-        Consultar("INSERT INTO tratamento (id_cadastro, id_tratamento, dt_tratamento) VALUES (1, 1, '2026-12-01 00:00:00'), (1, 2, NULL), (2, 2, NULL)")
+        Consultar("INSERT INTO tratamento (id_cadastro, id_tratamento, dt_tratamento) VALUES (1, 1, '2026-12-01 00:00:00'), (1, 2, NULL), (2, 2, NULL), (2, 3, NULL)")
         Consultar("INSERT INTO presenca (id_cadastro, id_tratamento, id_presenca) VALUES (2, 2, 7)")
         NaInterface(Sub()
             Dim f = Forms.Form1
@@ -67,9 +67,20 @@ Public Class TratamentoTestes
             f.btn_editarP.PerformClick()
             f.dtp_presenca.Value = #12/31/2026#
             Responder(Sub() f.btn_salvarP.PerformClick(), DialogResult.OK)
+            ' Moved onto treatment 1, whose attendance 1 exists: the error alone, and Salvar stays.
+            Clicar(f.dgvpresenca, 1)
+            f.btn_editarP.PerformClick()
+            f.CBTrat.Text = "00001"
+            Dim vistos = Responder(Sub() f.btn_salvarP.PerformClick(), DialogResult.OK)
+            Assert.StartsWith("Error Update:", Assert.Single(vistos))
+            Assert.True(f.btn_salvarP.Enabled)
             Clicar(f.dgvpresenca, 0)
             Responder(Sub() f.btnDeletarP.PerformClick(), DialogResult.Yes, DialogResult.OK)
             Assert.Equal({"02/12/2026", "31/12/2026"}, Coluna(f.dgvpresenca, 3))
+            ' Bia's treatments are 2 and 3: both listed, the last chosen.
+            Clicar(f.dgvDados, 1)
+            Assert.Empty(Responder(Sub() f.btn_incP.PerformClick()))
+            Assert.Equal({"00002", "00003", "00003"}, {f.CBTrat.Items(0), f.CBTrat.Items(1), f.CBTrat.Text})
         End Sub)
     End Sub
 
