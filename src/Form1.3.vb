@@ -88,6 +88,8 @@ Partial Public Class Form1
 
         End If
         If Not ExecutaSQL(strSQL) Then Exit Sub
+        ' The replaced picture is deleted only once the record no longer names it.
+        If originalNomeImagem <> novoNomeArquivo AndAlso File.Exists(originalNomeImagem) Then File.Delete(originalNomeImagem)
         Me.btnSalvar.Enabled = False
 
         MessageBox.Show("Registros Atualizados com Sucesso.", "Atualização", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -153,11 +155,6 @@ Partial Public Class Form1
         If originalNomeImagem = novoNomeArquivo Then 'nada mudou 
             ObtemArquivoImagens = nArquivo
         Else
-
-            If originalNomeImagem IsNot Nothing Or originalNomeImagem <> "" Then
-                If File.Exists(originalNomeImagem) Then File.Delete(originalNomeImagem)
-
-            End If
 
             If File.Exists(novoNomeArquivo) Then
                 If LCase(caminhoImagens & nArquivo) <> LCase(novoNomeArquivo) Then

@@ -223,15 +223,15 @@ Partial Public Class Form1
             ' Rows that reference the record are deleted first and cadastro last, so no presenca,
             ' tratamento, desencarnados or dependente row is left pointing at a missing record.
             strSQL = "delete from presenca where id_cadastro=" & lblId_cadastro.Text
-            ExecutaSQL(strSQL)
+            If Not ExecutaSQL(strSQL) Then btnDeletar.Enabled = True : Exit Sub
             strSQL = "delete from tratamento where id_cadastro=" & lblId_cadastro.Text
-            ExecutaSQL(strSQL)
+            If Not ExecutaSQL(strSQL) Then btnDeletar.Enabled = True : Exit Sub
             strSQL = "delete from desencarnados where id_cadastro=" & lblId_cadastro.Text
-            ExecutaSQL(strSQL)
+            If Not ExecutaSQL(strSQL) Then btnDeletar.Enabled = True : Exit Sub
             strSQL = "delete from dependente where id_cadastro=" & lblId_cadastro.Text
-            ExecutaSQL(strSQL)
+            If Not ExecutaSQL(strSQL) Then btnDeletar.Enabled = True : Exit Sub
             strSQL = "delete from cadastro where id_cadastro=" & lblId_cadastro.Text
-            ExecutaSQL(strSQL)
+            If Not ExecutaSQL(strSQL) Then btnDeletar.Enabled = True : Exit Sub
 
             RetornaDados(False)
             btnEditar.Enabled = False
@@ -552,7 +552,7 @@ Partial Public Class Form1
             strSQL = "delete from presenca where id_cadastro=" & lblId_cadastro.Text &
                 " And id_presenca =" & dgvpresenca.Item(2, dgvpresenca.CurrentRow.Index).Value &
                 " And id_tratamento=" & dgvpresenca.Item(1, dgvpresenca.CurrentRow.Index).Value
-            ExecutaSQL(strSQL)
+            If Not ExecutaSQL(strSQL) Then btnDeletarP.Enabled = True : Exit Sub
 
             ' The edit area is reset through the cancel handler before the grid is reloaded.
             btn_cancelarP_Click(0, e)

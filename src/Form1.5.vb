@@ -93,9 +93,6 @@ Partial Public Class Form1
                 End If
             End If
 
-            btnSalvarT.Enabled = False
-            btnCancelarT.Enabled = False
-            btnCancelarT.Visible = False
             txtSintomas.Text = txtSintomas.Text.Replace("""", "")
             txtSintomas.Text = txtSintomas.Text.Replace("*", "")
 
@@ -131,7 +128,10 @@ Partial Public Class Form1
                   " [fl_qua]=" & chkQua.Checked & ", " &
                   " [fl_qui]=" & chkQui.Checked & " WHERE id_cadastro = " & CInt(lblId_cadastro.Text) & " And id_tratamento = " & dgvTratamento(0, dgvTratamento.CurrentRow.Index).Value
             End If
-            ExecutaSQL(strSQL)
+            If Not ExecutaSQL(strSQL) Then Exit Sub
+            btnSalvarT.Enabled = False
+            btnCancelarT.Enabled = False
+            btnCancelarT.Visible = False
 
             'Atualiza a Agenda
 
@@ -203,9 +203,9 @@ Partial Public Class Form1
                 Exit Sub
             End If
             strSQL = "delete from presenca where id_cadastro=" & lblId_cadastro.Text & " And id_tratamento=" & dgvTratamento(0, dgvTratamento.CurrentRow.Index).Value
-            ExecutaSQL(strSQL)
+            If Not ExecutaSQL(strSQL) Then Exit Sub
             strSQL = "delete from tratamento where id_cadastro=" & lblId_cadastro.Text & " And id_tratamento=" & dgvTratamento(0, dgvTratamento.CurrentRow.Index).Value
-            ExecutaSQL(strSQL)
+            If Not ExecutaSQL(strSQL) Then Exit Sub
 
             btnCancelarT_Click(0, e)
             btnCancelarT_Click(0, e)

@@ -95,6 +95,13 @@ Public Class CadastroTestes
         Consultar("INSERT INTO dependente (id_cadastro, id_dependente, nm_nome) VALUES (1, 1, 'Lia')")
         NaInterface(Sub()
             AbrirFicha(Forms.Form1.TabPage2)
+            ' A delete that fails: the error alone, and Excluir stays.
+            Recusar("DELETE ON presenca")
+            Dim recusa = Responder(Sub() Forms.Form1.btnDeletar.PerformClick(), DialogResult.Yes, DialogResult.OK)
+            Assert.Equal(2, recusa.Count)
+            Assert.StartsWith("Error Update:", recusa(1))
+            Assert.True(Forms.Form1.btnDeletar.Enabled)
+            Aceitar()
             Dim vistos = Responder(Sub() Forms.Form1.btnDeletar.PerformClick(), DialogResult.Yes, DialogResult.OK)
             Assert.StartsWith("Tem certeza que deseja excluir o cadastro 00001, de ANA?", vistos(0))
             Assert.Equal({"Registros Atualizados com Sucesso."}, vistos.Skip(1))

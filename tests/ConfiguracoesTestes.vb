@@ -151,12 +151,19 @@ Public Class ConfiguracoesTestes
                             DuploClique(form1.dgvDados, 0)
                             form1.btnEditar.PerformClick()
                             form1.btnDeletarImagem.PerformClick() : ver()
+                            ' A write that fails keeps the stored picture.
+                            Recusar("UPDATE ON cadastro")
+                            form1.btnSalvar.PerformClick()
+                            Assert.True(IO.File.Exists(guardada))
+                            Aceitar()
                             form1.btnSalvar.PerformClick()
                         End Sub
                     form1.TabControl1.SelectedIndex = 1
-                    Dim vistos = Responder(passos, Escolher(origem & nome), DialogResult.OK, DialogResult.OK)
+                    Dim vistos = Responder(passos, Escolher(origem & nome), DialogResult.OK, DialogResult.OK, DialogResult.OK)
                     Dim marcador = Image.FromFile(Pasta & "Imagens/people.png").Size, foto = New Size(7, 5)
                     Assert.Equal({marcador, foto, marcador, foto, marcador, marcador}, vistas)
+                    Assert.StartsWith("Error Update:", vistos(2))
+                    vistos.RemoveAt(2)
                     Assert.Equal({"", "Registros Atualizados com Sucesso.", "Registros Atualizados com Sucesso."}, vistos)
                 End Sub)
             Assert.False(IO.File.Exists(guardada))

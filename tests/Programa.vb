@@ -148,6 +148,15 @@ Public Module Programa
         End Using
     End Sub
 
+    ''' <summary>Makes the database refuse a kind of write, e.g. "UPDATE ON tratamento", until Aceitar.</summary>
+    Public Sub Recusar(escrita As String)
+        Consultar("CREATE TRIGGER recusa BEFORE " & escrita & " BEGIN SELECT RAISE(ABORT, ''); END")
+    End Sub
+
+    Public Sub Aceitar()
+        Consultar("DROP TRIGGER recusa")
+    End Sub
+
     ''' <summary>Runs SQL on the database behind the program's back (for checks and set-up).</summary>
     Public Function Consultar(sql As String) As List(Of Object())
         Dim linhas As New List(Of Object())

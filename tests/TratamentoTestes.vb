@@ -31,9 +31,17 @@ Public Class TratamentoTestes
             f.btnEditarT.PerformClick()
             f.Num_cirurgia.Value = 5
             f.chk_operacao.Checked = False
+            ' Writes that fail: the error alone, and Salvar stays.
+            Recusar("UPDATE ON tratamento")
+            Assert.StartsWith("Error Update:", Assert.Single(Responder(Sub() f.btnSalvarT.PerformClick(), DialogResult.OK)))
+            Assert.True(f.btnSalvarT.Enabled)
+            Aceitar()
             Responder(Sub() f.btnSalvarT.PerformClick(), DialogResult.OK)
             Assert.Equal({5L, ""}, {f.dgvTratamento(4, 1).Value, f.dgvTratamento(14, 1).Value})
             Clicar(f.dgvTratamento, 0)
+            Recusar("DELETE ON presenca")
+            Assert.Equal(2, Responder(Sub() f.btnExcluirT.PerformClick(), DialogResult.Yes, DialogResult.OK).Count)
+            Aceitar()
             Responder(Sub() f.btnExcluirT.PerformClick(), DialogResult.Yes, DialogResult.OK)
             Assert.Equal({"00002"}, Coluna(f.dgvTratamento, 0))
             f.btnIncluirT.PerformClick()
@@ -75,6 +83,10 @@ Public Class TratamentoTestes
             Assert.StartsWith("Error Update:", Assert.Single(vistos))
             Assert.True(f.btn_salvarP.Enabled)
             Clicar(f.dgvpresenca, 0)
+            Recusar("DELETE ON presenca")
+            Assert.Equal(2, Responder(Sub() f.btnDeletarP.PerformClick(), DialogResult.Yes, DialogResult.OK).Count)
+            Assert.True(f.btnDeletarP.Enabled)
+            Aceitar()
             Responder(Sub() f.btnDeletarP.PerformClick(), DialogResult.Yes, DialogResult.OK)
             Assert.Equal({"02/12/2026", "31/12/2026"}, Coluna(f.dgvpresenca, 3))
             ' Bia's treatments are 2 and 3: both listed, the last chosen.
