@@ -54,23 +54,7 @@ Public Class Form3
     End Sub
 
     Public Sub PreencheCombo()
-        cb_afinidade.Items.Clear()
-        afinidades.Clear()
-        strSQL = "SELECT id_afinidade, ds_afinidade FROM afinidade ORDER BY id_afinidade"
-        Try
-            Cmd = New OleDb.OleDbCommand
-            If Conn.State = 0 Then Conn.Open()
-            Cmd.Connection = Conn
-            Cmd.CommandText = strSQL
-            Dim dr As OleDb.OleDbDataReader = Cmd.ExecuteReader
-            While dr.Read
-                afinidades.Add(CInt(dr.Item("id_afinidade")))
-                cb_afinidade.Items.Add(dr.Item("ds_afinidade").ToString)
-            End While
-            dr.Close()
-        Catch ex As Exception
-            MessageBox.Show(ex.Message)
-        End Try
+        PreencheAfinidades(cb_afinidade, afinidades)
     End Sub
 
     Private Sub PreencheGridDesencarnados()

@@ -10,7 +10,7 @@ Public Class FrmDependente
     Private id_dependente As Integer
 
     Private Sub FrmDependente_Load(sender As Object, e As EventArgs) Handles Me.Load
-        Call PreencheCombo()
+        Call PreencheAfinidades(cb_afinidade, afinidades)
         Call LimpaCampos()
         Call PreencheGridDependente()
     End Sub
@@ -62,26 +62,6 @@ Public Class FrmDependente
                 .Font = New Font("Tahoma", 9, FontStyle.Bold)
             End With
         End With
-    End Sub
-
-    Private Sub PreencheCombo()
-        cb_afinidade.Items.Clear()
-        afinidades.Clear()
-        strSQL = "SELECT id_afinidade, ds_afinidade FROM afinidade ORDER BY id_afinidade"
-        Try
-            Cmd = New OleDb.OleDbCommand
-            If Conn.State = 0 Then Conn.Open()
-            Cmd.Connection = Conn
-            Cmd.CommandText = strSQL
-            Dim dr As OleDb.OleDbDataReader = Cmd.ExecuteReader
-            While dr.Read
-                afinidades.Add(CInt(dr.Item("id_afinidade")))
-                cb_afinidade.Items.Add(dr.Item("ds_afinidade").ToString)
-            End While
-            dr.Close()
-        Catch ex As Exception
-            MessageBox.Show(ex.Message)
-        End Try
     End Sub
 
     Private Sub PreencheGridDependente()

@@ -186,6 +186,26 @@ Module modDataBase
             Return False
         End Try
     End Function
+    ''' <summary>Fills combo with the afinidades in id order, and ids with the id_afinidade of each item.</summary>
+    Public Sub PreencheAfinidades(combo As ComboBox, ids As List(Of Integer))
+        combo.Items.Clear()
+        ids.Clear()
+        strSQL = "SELECT id_afinidade, ds_afinidade FROM afinidade ORDER BY id_afinidade"
+        Try
+            Cmd = New OleDb.OleDbCommand
+            If Conn.State = 0 Then Conn.Open()
+            Cmd.Connection = Conn
+            Cmd.CommandText = strSQL
+            Dim dr As OleDb.OleDbDataReader = Cmd.ExecuteReader
+            While dr.Read
+                ids.Add(CInt(dr.Item("id_afinidade")))
+                combo.Items.Add(dr.Item("ds_afinidade").ToString)
+            End While
+            dr.Close()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+    End Sub
     Public sal As Byte() = Encoding.ASCII.GetBytes("SALT_PLACEHOLDER")
     Public Function Criptografar(ByVal mensagem As String)
         Dim senha As String = "ENCRYPTION_PASSWORD_PLACEHOLDER"
