@@ -93,7 +93,7 @@ Partial Public Class Form1
         Me.btnSalvar.Enabled = False
 
         MessageBox.Show("Registros Atualizados com Sucesso.", "Atualização", MessageBoxButtons.OK, MessageBoxIcon.Information)
-        If Conn.State = 1 Then Conn.Close()
+        If Conn.State = ConnectionState.Open Then Conn.Close()
 
 
         Me.dgvDados.Rows.Clear()
@@ -122,7 +122,7 @@ Partial Public Class Form1
 
     Private Function ExecutaSQL(ByVal Sql As String) As Boolean
         Cmd = New OleDbCommand()
-        If Conn.State = 0 Then Conn.Open()
+        If Conn.State = ConnectionState.Closed Then Conn.Open()
         Try
             With Cmd
                 .Connection = Conn
@@ -244,7 +244,7 @@ Partial Public Class Form1
     Private Sub txtCEP_TextChanged(sender As Object, e As EventArgs) Handles txtCEP.TextChanged
 
 
-        If Trim(Me.txtCEP.TextLength) <> 8 Then Exit Sub
+        If Me.txtCEP.TextLength <> 8 Then Exit Sub
         If Not Me.txtCEP.Text Like "########" Then Exit Sub
 
         Try
@@ -268,7 +268,7 @@ Partial Public Class Form1
             Dim strSQL As String = "select id_tipo_logr, te_descricao_cep,nm_bairro,NM_MUNI,sg_uf from ceps" & " where nu_cep=" & txtCEP.Text
 
             cmdCeps = New OleDbCommand
-            If conCeps.State = 0 Then conCeps.Open()
+            If conCeps.State = ConnectionState.Closed Then conCeps.Open()
 
             cmdCeps.Connection = conCeps
             cmdCeps.CommandText = strSQL
@@ -429,7 +429,7 @@ Partial Public Class Form1
 
         Try
             Cmd = New OleDbCommand
-            If Conn.State = 0 Then Conn.Open()
+            If Conn.State = ConnectionState.Closed Then Conn.Open()
 
             Cmd.Connection = Conn
             Cmd.CommandText = strSQL

@@ -203,9 +203,9 @@ Partial Public Class Form1
     Private Sub btnDeletar_Click(sender As Object, e As EventArgs) Handles btnDeletar.Click
         ' The button is disabled first so a second click cannot start another delete while this
         ' one runs.
-        btnDeletar.Enabled = 0
+        btnDeletar.Enabled = False
         Try
-            Dim resultm As String
+            Dim resultm As DialogResult
 
             resultm = MessageBox.Show(Me,
         "Tem certeza que deseja excluir o cadastro " & lblId_cadastro.Text & ", de " & lbl_nomeT.Text & "? " &
@@ -213,9 +213,7 @@ Partial Public Class Form1
         "Excluir Cadastro",
         MessageBoxButtons.YesNo,
         MessageBoxIcon.Exclamation)
-            ' The DialogResult is kept as the text of its numeric code. DialogResult.No and vbNo
-            ' are both 7, so the comparison holds.
-            If resultm = vbNo Then
+            If resultm = DialogResult.No Then
                 btnDeletar.Enabled = True
                 Exit Sub
             End If
@@ -337,8 +335,8 @@ Partial Public Class Form1
     Private Sub txtCEP_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtCEP.KeyPress
         If Not Char.IsDigit(e.KeyChar) Then
             e.Handled = True
-            ' Code 8 is Backspace, the only non-digit key let through.
-            If Asc(e.KeyChar) = 8 Then
+            ' Backspace is the only non-digit key let through.
+            If e.KeyChar = ControlChars.Back Then
                 e.Handled = False
             End If
         End If
@@ -349,14 +347,14 @@ Partial Public Class Form1
     End Sub
 
     Private Sub SairToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles SairToolStripMenuItem.Click
-        Dim resultm As String
+        Dim resultm As DialogResult
 
         resultm = MessageBox.Show(Me,
         "Tem certeza que deseja sair?",
         "Sair",
         MessageBoxButtons.YesNo,
         MessageBoxIcon.Exclamation)
-        If resultm = vbNo Then Exit Sub
+        If resultm = DialogResult.No Then Exit Sub
         If Conn.State = ConnectionState.Open Then Conn.Close()
         Application.Exit()
     End Sub
@@ -533,16 +531,16 @@ Partial Public Class Form1
     End Sub
 
     Private Sub btnDeletarP_Click(sender As Object, e As EventArgs) Handles btnDeletarP.Click
-        btnDeletarP.Enabled = 0
+        btnDeletarP.Enabled = False
         Try
-            Dim resultm As String
+            Dim resultm As DialogResult
 
             resultm = MessageBox.Show(Me,
         "Tem certeza que deseja excluir a presença do dia " & dgvpresenca.Item(3, dgvpresenca.CurrentRow.Index).Value & ", de " & lbl_nomeP.Text & "?",
         "Excluir registro de presença",
         MessageBoxButtons.YesNo,
         MessageBoxIcon.Exclamation)
-            If resultm = vbNo Then
+            If resultm = DialogResult.No Then
                 btnDeletarP.Enabled = True
                 Exit Sub
             End If

@@ -64,10 +64,10 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Button12_Click_1(sender As Object, e As EventArgs) Handles Button12.Click
-        Dim strmsg As String
-        strmsg = MessageBox.Show(Me, "Tem certeza que deseja sair?", "Sair", MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
+        Dim resultm As DialogResult
+        resultm = MessageBox.Show(Me, "Tem certeza que deseja sair?", "Sair", MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
         ' Answering No leaves the form and the connection as they are.
-        If strmsg = vbNo Then
+        If resultm = DialogResult.No Then
             Exit Sub
         End If
         If Conn.State = ConnectionState.Open Then

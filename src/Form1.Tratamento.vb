@@ -145,11 +145,11 @@ Partial Public Class Form1
                 Cmd.CommandText = strSelect
                 Cmd.Parameters.AddWithValue("@nome", lbl_nomeT.Text.ToUpper)
                 Dim cfr As OleDbDataReader = Cmd.ExecuteReader()
-                Dim m As String
+                Dim m As DialogResult
                 While cfr.Read
                     If IsDBNull(cfr("dt_agenda")) Then
                         m = MessageBox.Show(Me, "Agendar avaliação para o dia " & Format(dtp_retornoAv2.Value, "dd/MM/yyyy") & "?", "Agendar avaliação", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation)
-                        If CDbl(m) = vbYes Then
+                        If m = DialogResult.Yes Then
                             strSQL = "UPDATE agenda set dt_agenda = """ & Format(dtp_retornoAv2.Value, "dd/MM/yyyy") & """ WHERE ucase(NM_NOME)='" & lbl_nomeT.Text.ToUpper.Replace("'", "''") & "' And dt_agenda Is Null And fl_comparecimento=false"
                             ExecutaSQL(strSQL)
                         End If
@@ -158,7 +158,7 @@ Partial Public Class Form1
                             MessageBox.Show(Me, "Existe agendamento para avaliação no dia " & cfr("dt_agenda") & ".", "Agendar avaliação", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                         Else
                             m = MessageBox.Show(Me, "Existe agendamento para avaliação no dia " & cfr("dt_agenda") & ".  Reagendar para o dia " & Format(dtp_retornoAv2.Value, "dd/MM/yyyy") & "?", "Agendar avaliação", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation)
-                            If CDbl(m) = vbYes Then
+                            If m = DialogResult.Yes Then
                                 strSQL = "UPDATE agenda set dt_agenda = """ & Format(dtp_retornoAv2.Value, "dd/MM/yyyy") & """ WHERE ucase(NM_NOME)='" & lbl_nomeT.Text.ToUpper.Replace("'", "''") & "' And fl_comparecimento=false"
                                 ExecutaSQL(strSQL)
                             End If
@@ -167,7 +167,7 @@ Partial Public Class Form1
                 End While
                 If Not cfr.HasRows Then
                     m = MessageBox.Show(Me, "Agendar avaliação para o dia " & Format(dtp_retornoAv2.Value, "dd/MM/yyyy") & "?", "Agendar avaliação", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation)
-                    If CDbl(m) = vbYes Then
+                    If m = DialogResult.Yes Then
                         Cmd = New OleDbCommand
                         If Conn.State = ConnectionState.Closed Then Conn.Open()
                         Cmd.Connection = Conn
@@ -197,9 +197,9 @@ Partial Public Class Form1
         Btn_Desencarnados.Enabled = False
 
         Try
-            Dim m As String
+            Dim m As DialogResult
             m = MessageBox.Show(Me, "Tem certeza que deseja excluir o tratamento " & dgvTratamento(0, dgvTratamento.CurrentRow.Index).Value & "? Isso excluirá as presenças relacionadas a esse tratamento.", "Excluir registro de tratamento", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation)
-            If CDbl(m) = vbNo Then
+            If m = DialogResult.No Then
                 Exit Sub
             End If
             strSQL = "delete from presenca where id_cadastro=" & lblId_cadastro.Text & " And id_tratamento=" & dgvTratamento(0, dgvTratamento.CurrentRow.Index).Value

@@ -64,7 +64,7 @@ Public Class Form10
             Dim dr As OleDb.OleDbDataReader
             Dim Linha As Long
             Cmd = New OleDb.OleDbCommand
-            If conCeps.State = 0 Then conCeps.Open()
+            If conCeps.State = ConnectionState.Closed Then conCeps.Open()
             Cmd.Connection = conCeps
             Cmd.CommandText = strSQL
             Cmd.Parameters.AddWithValue("@logradouro", "%" & Trim(txtLogradouro.Text) & "%")

@@ -67,7 +67,7 @@ Public Class Form3
             Dim dr As OleDb.OleDbDataReader
             Dim Linha As Long
             Cmd = New OleDb.OleDbCommand
-            If Conn.State = 0 Then Conn.Open()
+            If Conn.State = ConnectionState.Closed Then Conn.Open()
             Cmd.Connection = Conn
             Cmd.CommandText = strSQL
             Cmd.Parameters.AddWithValue("@id_cadastro", id_cadastro)
@@ -127,7 +127,7 @@ Public Class Form3
                 strSQL = "UPDATE desencarnados SET nm_nome = ?, id_afinidade = ?, fl_listar = ? WHERE id_cadastro = ? AND id_desenc = ?"
             End If
             Cmd = New OleDb.OleDbCommand
-            If Conn.State = 0 Then Conn.Open()
+            If Conn.State = ConnectionState.Closed Then Conn.Open()
             Cmd.Connection = Conn
             Cmd.CommandText = strSQL
             Cmd.Parameters.AddWithValue("@nm_nome", txt_nome.Text.Trim)
@@ -151,7 +151,7 @@ Public Class Form3
         Try
             strSQL = "DELETE FROM desencarnados WHERE id_cadastro = ? AND id_desenc = ?"
             Cmd = New OleDb.OleDbCommand
-            If Conn.State = 0 Then Conn.Open()
+            If Conn.State = ConnectionState.Closed Then Conn.Open()
             Cmd.Connection = Conn
             Cmd.CommandText = strSQL
             Cmd.Parameters.AddWithValue("@id_cadastro", id_cadastro)

@@ -99,7 +99,7 @@ Public Class Form4
             Dim dr As OleDb.OleDbDataReader
             Dim Linha As Long
             Cmd = New OleDb.OleDbCommand
-            If Conn.State = 0 Then Conn.Open()
+            If Conn.State = ConnectionState.Closed Then Conn.Open()
             Cmd.Connection = Conn
             Cmd.CommandText = strSQL
             Cmd.Parameters.AddWithValue("@inicio", dtp_data.Value.Date)
@@ -147,7 +147,7 @@ Public Class Form4
             Dim dr As OleDb.OleDbDataReader
             Dim Linha As Long
             Cmd = New OleDb.OleDbCommand
-            If Conn.State = 0 Then Conn.Open()
+            If Conn.State = ConnectionState.Closed Then Conn.Open()
             Cmd.Connection = Conn
             Cmd.CommandText = strSQL
             Cmd.Parameters.AddWithValue("@dia", dtp_data.Value.Date)

@@ -70,7 +70,7 @@ Public Class Form5
         openFileDialog.FileName = "Nome Arquivo"
         openFileDialog.Filter = "Arquivos Banco Access (DALDERO.accdb)|DALDERO.accdb"
 
-        Dim ret = openFileDialog.ShowDialog()
+        openFileDialog.ShowDialog()
         Dim url As String = openFileDialog.FileName
 
         ' FileName is preset to this placeholder, so if it comes back unchanged the dialog was
@@ -95,7 +95,7 @@ Public Class Form5
         openFileDialog.FileName = "Nome Arquivo"
         openFileDialog.Filter = "Arquivos Banco Access (CEPS.accdb)|CEPS.accdb"
 
-        Dim ret = openFileDialog.ShowDialog()
+        openFileDialog.ShowDialog()
         Dim url As String = openFileDialog.FileName
 
         If (openFileDialog.FileName = "Nome Arquivo") Then

@@ -61,7 +61,7 @@ Public Class Form6
             Dim dr As OleDb.OleDbDataReader
             Dim Linha As Long
             Cmd = New OleDb.OleDbCommand
-            If Conn.State = 0 Then Conn.Open()
+            If Conn.State = ConnectionState.Closed Then Conn.Open()
             Cmd.Connection = Conn
             Cmd.CommandText = strSQL
             dr = Cmd.ExecuteReader
@@ -90,7 +90,7 @@ Public Class Form6
         End If
         Try
             Cmd = New OleDb.OleDbCommand
-            If Conn.State = 0 Then Conn.Open()
+            If Conn.State = ConnectionState.Closed Then Conn.Open()
             Cmd.Connection = Conn
             Cmd.CommandText = "INSERT INTO agenda (nm_nome, dt_agenda, fl_comparecimento) VALUES (?, ?, ?)"
             ' The name is kept in upper case, as the treatment save compares it with
@@ -113,7 +113,7 @@ Public Class Form6
             With dgvGeral.Rows(e.RowIndex)
                 .Cells(3).Value = Not CBool(.Cells(3).Value)
                 Cmd = New OleDb.OleDbCommand
-                If Conn.State = 0 Then Conn.Open()
+                If Conn.State = ConnectionState.Closed Then Conn.Open()
                 Cmd.Connection = Conn
                 Cmd.CommandText = "UPDATE agenda SET fl_comparecimento = ? WHERE id_agenda = ?"
                 Cmd.Parameters.AddWithValue("@fl_comparecimento", CBool(.Cells(3).Value))

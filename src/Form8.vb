@@ -42,7 +42,7 @@ Public Class Form8
             Dim dr As OleDb.OleDbDataReader
             Dim Linha As Long
             Cmd = New OleDb.OleDbCommand
-            If Conn.State = 0 Then Conn.Open()
+            If Conn.State = ConnectionState.Closed Then Conn.Open()
             Cmd.Connection = Conn
             Cmd.CommandText = strSQL
             dr = Cmd.ExecuteReader
@@ -74,7 +74,7 @@ Public Class Form8
 
         Try
             Cmd = New OleDb.OleDbCommand
-            If Conn.State = 0 Then Conn.Open()
+            If Conn.State = ConnectionState.Closed Then Conn.Open()
             Cmd.Connection = Conn
             strSQL = "SELECT nm_usuario FROM usuario WHERE nm_usuario = ?"
             Cmd.CommandText = strSQL
@@ -118,7 +118,7 @@ Public Class Form8
 
         Try
             Cmd = New OleDb.OleDbCommand
-            If Conn.State = 0 Then Conn.Open()
+            If Conn.State = ConnectionState.Closed Then Conn.Open()
             Cmd.Connection = Conn
             strSQL = "DELETE FROM usuario WHERE nm_usuario = ?"
             Cmd.CommandText = strSQL

@@ -26,7 +26,7 @@ Public Class Form9
         strSQL = "UPDATE usuario SET tx_senha = ? WHERE nm_usuario = ? AND tx_senha = ?"
         Try
             Cmd = New OleDb.OleDbCommand
-            If Conn.State = 0 Then Conn.Open()
+            If Conn.State = ConnectionState.Closed Then Conn.Open()
             Cmd.Connection = Conn
             Cmd.CommandText = strSQL
             Cmd.Parameters.AddWithValue("@tx_senha_nova", Criptografar(txt_nova_senha.Text))

@@ -78,7 +78,7 @@ Public Class FrmCuraIrrPrece
             Dim dr As OleDb.OleDbDataReader
             Dim Linha As Long
             Cmd = New OleDb.OleDbCommand
-            If Conn.State = 0 Then Conn.Open()
+            If Conn.State = ConnectionState.Closed Then Conn.Open()
             Cmd.Connection = Conn
             Cmd.CommandText = strSQL
             If BUSCA1 <> "" Then
@@ -114,7 +114,7 @@ Public Class FrmCuraIrrPrece
             With dgvCura.Rows(e.RowIndex)
                 .Cells(e.ColumnIndex).Value = Not CBool(.Cells(e.ColumnIndex).Value)
                 Cmd = New OleDb.OleDbCommand
-                If Conn.State = 0 Then Conn.Open()
+                If Conn.State = ConnectionState.Closed Then Conn.Open()
                 Cmd.Connection = Conn
                 Cmd.Parameters.AddWithValue("@valor", CBool(.Cells(e.ColumnIndex).Value))
                 Cmd.Parameters.AddWithValue("@id_cadastro", CInt(.Cells(0).Value))

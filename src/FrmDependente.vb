@@ -74,7 +74,7 @@ Public Class FrmDependente
             Dim dr As OleDb.OleDbDataReader
             Dim Linha As Long
             Cmd = New OleDb.OleDbCommand
-            If Conn.State = 0 Then Conn.Open()
+            If Conn.State = ConnectionState.Closed Then Conn.Open()
             Cmd.Connection = Conn
             Cmd.CommandText = strSQL
             Cmd.Parameters.AddWithValue("@id_cadastro", id_cadastro)
@@ -140,7 +140,7 @@ Public Class FrmDependente
                 strSQL = "UPDATE dependente SET NM_NOME = ?, ID_AFINIDADE = ?, FL_PRECE = ?, FL_CURA = ?, FL_IRRADIACAO = ? WHERE ID_CADASTRO = ? AND ID_DEPENDENTE = ?"
             End If
             Cmd = New OleDb.OleDbCommand
-            If Conn.State = 0 Then Conn.Open()
+            If Conn.State = ConnectionState.Closed Then Conn.Open()
             Cmd.Connection = Conn
             Cmd.CommandText = strSQL
             Cmd.Parameters.AddWithValue("@nm_nome", txt_nome.Text.Trim)
@@ -166,7 +166,7 @@ Public Class FrmDependente
         Try
             strSQL = "DELETE FROM dependente WHERE ID_CADASTRO = ? AND ID_DEPENDENTE = ?"
             Cmd = New OleDb.OleDbCommand
-            If Conn.State = 0 Then Conn.Open()
+            If Conn.State = ConnectionState.Closed Then Conn.Open()
             Cmd.Connection = Conn
             Cmd.CommandText = strSQL
             Cmd.Parameters.AddWithValue("@id_cadastro", id_cadastro)

@@ -82,7 +82,7 @@ Public Class FrmDesobsessao
             Dim dr As OleDb.OleDbDataReader
             Dim Linha As Long
             Cmd = New OleDb.OleDbCommand
-            If Conn.State = 0 Then Conn.Open()
+            If Conn.State = ConnectionState.Closed Then Conn.Open()
             Cmd.Connection = Conn
             Cmd.CommandText = strSQL
             ' The % signs make it a contains match. The value is uppercased to compare with ucase

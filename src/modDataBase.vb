@@ -104,16 +104,13 @@ Module modDataBase
 #Region "FUNCOES DE ARQUIVO INI"
     Public Function LeArquivoINI(ByVal file_name As String, ByVal section_name As String, ByVal key_name As String, ByVal default_value As String) As String
         Dim sb As New System.Text.StringBuilder(500)
-        Dim ret As Integer = GetPrivateProfileString(section_name, key_name, default_value, sb, 500, file_name)
+        GetPrivateProfileString(section_name, key_name, default_value, sb, 500, file_name)
         LeArquivoINI = sb.ToString()
     End Function
 
 
     Public Function nomeArquivoINI() As String
-        Dim str As String = Application.StartupPath
-        str = MyPath(Application.StartupPath) + "DALDERO_config.ini"
-
-        Return str
+        Return MyPath(Application.StartupPath) + "DALDERO_config.ini"
     End Function
     Public Sub gravaArquivoini()
         Dim arquivoini As String = nomeArquivoINI()
@@ -193,7 +190,7 @@ Module modDataBase
         strSQL = "SELECT id_afinidade, ds_afinidade FROM afinidade ORDER BY id_afinidade"
         Try
             Cmd = New OleDb.OleDbCommand
-            If Conn.State = 0 Then Conn.Open()
+            If Conn.State = ConnectionState.Closed Then Conn.Open()
             Cmd.Connection = Conn
             Cmd.CommandText = strSQL
             Dim dr As OleDb.OleDbDataReader = Cmd.ExecuteReader
@@ -322,8 +319,6 @@ Module modDataBase
     End Function
     Public Function Limpa_Texto(ByVal texto As String)
         Dim x As Integer
-
-        Dim retorno As String = ""
         Dim comAcento As String = "ÄÅÁÂÀÃäáâàãÉÊËÈéêëèÍÎÏÌíîïìÖÓÔÒÕöóôòõÜÚÛüúûùÇçÑñ"
         Dim semAcento As String = "AAAAAAaaaaaEEEEeeeeIIIIiiiiOOOOOoooooUUUuuuuCcNn"
 
@@ -336,9 +331,7 @@ Module modDataBase
         texto = texto.Replace("/", "")
         texto = texto.Replace(".", "")
 
-        retorno = texto
-
-        Return retorno
+        Return texto
     End Function
 
 End Module
