@@ -11,7 +11,7 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSalvar.Click
+    Private Sub btnSalvar_Click(sender As Object, e As EventArgs) Handles btnSalvar.Click
 
 
         If mskCPF.MaskFull = True And ValidaCPF(mskCPF.Text) = False Then
@@ -145,11 +145,11 @@ Partial Public Class Form1
 
     Private Function ObtemArquivoImagens() As String
 
-        Dim Nr_Caminho() As String
+        Dim partesCaminho() As String
         Dim nArquivo As String
 
-        Nr_Caminho = Split(novoNomeArquivo, IO.Path.DirectorySeparatorChar)
-        nArquivo = Nr_Caminho(UBound(Nr_Caminho))
+        partesCaminho = Split(novoNomeArquivo, IO.Path.DirectorySeparatorChar)
+        nArquivo = partesCaminho(UBound(partesCaminho))
         ObtemArquivoImagens = nArquivo
 
         If originalNomeImagem = novoNomeArquivo Then 'nada mudou 
@@ -168,7 +168,7 @@ Partial Public Class Form1
 
     End Function
 
-    Private Sub btnBrowse_Click(sender As Object, e As EventArgs) Handles btnProcurar.Click
+    Private Sub btnProcurar_Click(sender As Object, e As EventArgs) Handles btnProcurar.Click
 
         Dim OFD As New OpenFileDialog
 
@@ -189,7 +189,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub btnDeleteImg_Click(sender As Object, e As EventArgs) Handles btnDeletarImagem.Click
+    Private Sub btnDeletarImagem_Click(sender As Object, e As EventArgs) Handles btnDeletarImagem.Click
 
         If originalNomeImagem = "" Or originalNomeImagem.Length = 0 Then Exit Sub
 
@@ -370,7 +370,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles btncancelar.Click
+    Private Sub btncancelar_Click(sender As Object, e As EventArgs) Handles btncancelar.Click
 
         vNOVO = False
         vEDITAR = False

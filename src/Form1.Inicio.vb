@@ -321,7 +321,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub RetornaDados(Optional blnProcura As Boolean = False)
-        Dim PK As Long
+        Dim linha As Long
         Dim filtro As String = ""
         dgvDados.Rows.Clear()
 
@@ -344,18 +344,18 @@ Partial Public Class Form1
             If blnProcura Then Cmd.Parameters.AddWithValue("@nome", filtro)
 
             Dim DR = Cmd.ExecuteReader
-            PK = dgvDados.RowCount
+            linha = dgvDados.RowCount
             While DR.Read
                 With dgvDados
-                    .Rows.Add(PK)
-                    .Rows(PK).Cells(0).Value = DR("cadastro").ToString
-                    .Rows(PK).Cells(1).Value = DR("nm_nome").ToString.ToUpper
-                    .Rows(PK).Cells(2).Value = DR("dt_nasc").ToString
-                    .Rows(PK).Cells(3).Value = DR("SEXO").ToString
-                    .Rows(PK).Cells(4).Value = DR("nm_mae").ToString
-                    .Rows(PK).Cells(5).Value = DR("nm_foto").ToString
+                    .Rows.Add(linha)
+                    .Rows(linha).Cells(0).Value = DR("cadastro").ToString
+                    .Rows(linha).Cells(1).Value = DR("nm_nome").ToString.ToUpper
+                    .Rows(linha).Cells(2).Value = DR("dt_nasc").ToString
+                    .Rows(linha).Cells(3).Value = DR("SEXO").ToString
+                    .Rows(linha).Cells(4).Value = DR("nm_mae").ToString
+                    .Rows(linha).Cells(5).Value = DR("nm_foto").ToString
                 End With
-                PK = PK + 1
+                linha = linha + 1
             End While
 
             lblRecordCount.Text = "[Total : " & dgvDados.RowCount & " registros]"
@@ -373,7 +373,7 @@ Partial Public Class Form1
         RetornaDados()
 
     End Sub
-    Private Sub dgvData_DoubleClick(sender As Object, e As EventArgs) Handles dgvDados.DoubleClick
+    Private Sub dgvDados_DoubleClick(sender As Object, e As EventArgs) Handles dgvDados.DoubleClick
         If dgvDados.CurrentRow Is Nothing Then Return
         Dim linha As Integer = dgvDados.CurrentRow.Index
 

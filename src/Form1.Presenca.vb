@@ -176,7 +176,7 @@ Partial Public Class Form1
 
     Private Sub dgvDados_CellMouseClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dgvDados.CellMouseClick
 
-        Button1_Click(0, e)
+        btncancelar_Click(0, e)
         apresenta_ficha("indef")
         limpar_tratamento()
         limpar_presenca()
@@ -247,7 +247,7 @@ Partial Public Class Form1
             novoNomeArquivo = ""
             originalNomeImagem = ""
             picImagem.Image = Image.FromFile(caminhoImagens & "people.png")
-            Button1_Click(0, e)
+            btncancelar_Click(0, e)
 
             MessageBox.Show("Registros Atualizados com Sucesso.", "Excluir Cadastro", MessageBoxButtons.OK,
                 MessageBoxIcon.Information)
@@ -402,7 +402,7 @@ Partial Public Class Form1
         End Try
 
     End Sub
-    Private Sub Button12_Click(sender As System.Object, e As System.EventArgs) Handles btn_incP.Click
+    Private Sub btn_incP_Click(sender As System.Object, e As System.EventArgs) Handles btn_incP.Click
 
         ' "[]" or empty means no person has been loaded yet.
         If lbl_nomeP.Text = "[]" Or lbl_nomeP.Text = "" Then Exit Sub

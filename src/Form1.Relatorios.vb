@@ -5,7 +5,7 @@ Imports CrystalDecisions.Shared
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Private Sub dgvTratamento_CellContentClick_1(sender As Object, e As DataGridViewCellEventArgs) Handles dgvTratamento.CellContentClick
+    Private Sub dgvTratamento_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgvTratamento.CellContentClick
         ' CurrentRow is read in every line below, so an empty grid must stop here.
         If dgvTratamento.Rows.Count = 0 Then
             Exit Sub
@@ -121,13 +121,13 @@ Partial Public Class Form1
 
         Cmd.Connection = Conn
         Cmd.CommandText = strSQL
-        Dim Read_Cmd As OleDbDataReader = Cmd.ExecuteReader()
+        Dim dados As OleDbDataReader = Cmd.ExecuteReader()
 
         Dim atualizaNome As OleDbCommand = New OleDbCommand()
         atualizaNome.Connection = Conn
         atualizaNome.CommandType = CommandType.Text
 
-        Do While Read_Cmd.Read()
+        Do While dados.Read()
             ' OLE DB binds ? placeholders by position and ignores parameter names. The two Adds
             ' below must stay in the same order as the ?s.
             strSQL = "UPDATE cadastro SET " &
@@ -140,11 +140,11 @@ Partial Public Class Form1
             atualizaNome.Parameters.Clear()
             ' A null nm_nome becomes an empty string through DBNull.ToString before it reaches
             ' Limpa_Texto.
-            atualizaNome.Parameters.AddWithValue("@nm_nome_l", Limpa_Texto(Read_Cmd("nm_nome").ToString()))
-            atualizaNome.Parameters.AddWithValue("@id_cadastro", Read_Cmd("id_cadastro"))
+            atualizaNome.Parameters.AddWithValue("@nm_nome_l", Limpa_Texto(dados("nm_nome").ToString()))
+            atualizaNome.Parameters.AddWithValue("@id_cadastro", dados("id_cadastro"))
             atualizaNome.ExecuteNonQuery()
         Loop
-        Read_Cmd.Close()
+        dados.Close()
         atualizaNome.Dispose()
     End Sub
 
@@ -211,7 +211,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Btn_fichacir_Click(sender As Object, e As EventArgs) Handles Btn_FichaCir.Click
+    Private Sub Btn_FichaCir_Click(sender As Object, e As EventArgs) Handles Btn_FichaCir.Click
         ' The button stays disabled after this, including after the early exits below, until a
         ' treatment row is clicked again.
         Btn_FichaCir.Enabled = False
@@ -250,7 +250,7 @@ Partial Public Class Form1
         End If
 
         Form2.Text = "Ficha Cirúrgica"
-        Dim ficha2 As New ParameterFields()
+        Dim parametros As New ParameterFields()
         Dim campo_Nome As New ParameterField()
         Dim campo_dt_operacao As New ParameterField()
         Dim campo_hr_operacao As New ParameterField()
@@ -287,50 +287,50 @@ Partial Public Class Form1
         campo_Nome.ParameterFieldName = "nome"
         nome.Value = p_nome
         campo_Nome.CurrentValues.Add(nome)
-        ficha2.Add(campo_Nome)
+        parametros.Add(campo_Nome)
 
         campo_dt_operacao.ParameterFieldName = "dt_operacao"
         dt_operacao.Value = p_dt_op
         campo_dt_operacao.CurrentValues.Add(dt_operacao)
-        ficha2.Add(campo_dt_operacao)
+        parametros.Add(campo_dt_operacao)
 
         campo_hr_operacao.ParameterFieldName = "hr_operacao"
         hr_operacao.Value = p_hr_op
         campo_hr_operacao.CurrentValues.Add(hr_operacao)
-        ficha2.Add(campo_hr_operacao)
+        parametros.Add(campo_hr_operacao)
 
         campo_hr_curativo.ParameterFieldName = "hr_curativo"
         hr_curativo.Value = p_hr_curativo
         campo_hr_curativo.CurrentValues.Add(hr_curativo)
-        ficha2.Add(campo_hr_curativo)
+        parametros.Add(campo_hr_curativo)
 
         campo_sintomas.ParameterFieldName = "sintomas"
         sint.Value = p_sintomas
         campo_sintomas.CurrentValues.Add(sint)
-        ficha2.Add(campo_sintomas)
+        parametros.Add(campo_sintomas)
 
         campo_quarta.ParameterFieldName = "quarta"
         qua.Value = p_quarta
         campo_quarta.CurrentValues.Add(qua)
-        ficha2.Add(campo_quarta)
+        parametros.Add(campo_quarta)
 
         campo_quinta.ParameterFieldName = "quinta"
         quin.Value = p_quinta
         campo_quinta.CurrentValues.Add(quin)
-        ficha2.Add(campo_quinta)
+        parametros.Add(campo_quinta)
 
         campo_nm_medico.ParameterFieldName = "nm_medico"
         medico.Value = p_medico
         campo_nm_medico.CurrentValues.Add(medico)
-        ficha2.Add(campo_nm_medico)
+        parametros.Add(campo_nm_medico)
 
         campo_terca.ParameterFieldName = "terca"
         ter.Value = p_terca
         campo_terca.CurrentValues.Add(ter)
-        ficha2.Add(campo_terca)
+        parametros.Add(campo_terca)
 
         ' The viewer must receive its parameters before the report source is set.
-        Form2.CrystalReportViewer1.ParameterFieldInfo = ficha2
+        Form2.CrystalReportViewer1.ParameterFieldInfo = parametros
 
         ' The report file is loaded from the LocalBanco folder, so LocalBanco must end with a path
         ' separator.
@@ -348,7 +348,7 @@ Partial Public Class Form1
             Exit Sub
         End If
 
-        Dim ficha2 As New ParameterFields()
+        Dim parametros As New ParameterFields()
 
         Dim campo_pimagem As New ParameterField()
 
@@ -358,9 +358,9 @@ Partial Public Class Form1
         campo_pimagem.ParameterFieldName = "pimagem"
         pimagem.Value = caminhoImagens
         campo_pimagem.CurrentValues.Add(pimagem)
-        ficha2.Add(campo_pimagem)
+        parametros.Add(campo_pimagem)
 
-        Form2.CrystalReportViewer1.ParameterFieldInfo = ficha2
+        Form2.CrystalReportViewer1.ParameterFieldInfo = parametros
 
         Form2.CrystalReportViewer1.ReportSource = LocalBanco & "FichaAvaliacao.rpt"
         Form2.CrystalReportViewer1.LogOnInfo(0).ConnectionInfo.Password = "YOUR_DB_PASSWORD"
@@ -421,12 +421,12 @@ Partial Public Class Form1
         FrmDependente.ShowDialog()
     End Sub
 
-    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles btn_prontuario.Click
+    Private Sub btn_prontuario_Click(sender As Object, e As EventArgs) Handles btn_prontuario.Click
 
 
         Form2.Text = "Prontuário"
 
-        Dim ficha3 As New ParameterFields()
+        Dim parametros As New ParameterFields()
 
         Dim campo_destaque As New ParameterField()
 
@@ -436,9 +436,9 @@ Partial Public Class Form1
         destaque_cor.Value = IIf(CorDestaque = "", "preto", CorDestaque)
         campo_destaque.ParameterFieldName = "destaque"
         campo_destaque.CurrentValues.Add(destaque_cor)
-        ficha3.Add(campo_destaque)
+        parametros.Add(campo_destaque)
 
-        Form2.CrystalReportViewer1.ParameterFieldInfo = ficha3
+        Form2.CrystalReportViewer1.ParameterFieldInfo = parametros
         Form2.Ficha1.ReportOptions.EnableSaveDataWithReport = False
         Form2.CrystalReportViewer1.ReportSource = LocalBanco & "Prontuario.rpt"
         Form2.CrystalReportViewer1.SelectionFormula = "{CADASTRO.ID_CADASTRO}=" & dgvDados.Item(0, dgvDados.CurrentRow.Index).Value

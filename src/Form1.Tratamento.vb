@@ -144,20 +144,20 @@ Partial Public Class Form1
                 Cmd.Connection = Conn
                 Cmd.CommandText = strSelect
                 Cmd.Parameters.AddWithValue("@nome", lbl_nomeT.Text.ToUpper)
-                Dim cfr As OleDbDataReader = Cmd.ExecuteReader()
+                Dim agendamentos As OleDbDataReader = Cmd.ExecuteReader()
                 Dim m As DialogResult
-                While cfr.Read
-                    If IsDBNull(cfr("dt_agenda")) Then
+                While agendamentos.Read
+                    If IsDBNull(agendamentos("dt_agenda")) Then
                         m = MessageBox.Show(Me, "Agendar avaliação para o dia " & Format(dtp_retornoAv2.Value, "dd/MM/yyyy") & "?", "Agendar avaliação", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation)
                         If m = DialogResult.Yes Then
                             strSQL = "UPDATE agenda set dt_agenda = """ & Format(dtp_retornoAv2.Value, "dd/MM/yyyy") & """ WHERE ucase(NM_NOME)='" & lbl_nomeT.Text.ToUpper.Replace("'", "''") & "' And dt_agenda Is Null And fl_comparecimento=false"
                             ExecutaSQL(strSQL)
                         End If
                     Else
-                        If CDate(cfr("dt_agenda")) = CDate(Format(dtp_retornoAv2.Value, "dd/MM/yyyy")) Then 'achou o mesmo dia
-                            MessageBox.Show(Me, "Existe agendamento para avaliação no dia " & cfr("dt_agenda") & ".", "Agendar avaliação", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                        If CDate(agendamentos("dt_agenda")) = CDate(Format(dtp_retornoAv2.Value, "dd/MM/yyyy")) Then 'achou o mesmo dia
+                            MessageBox.Show(Me, "Existe agendamento para avaliação no dia " & agendamentos("dt_agenda") & ".", "Agendar avaliação", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                         Else
-                            m = MessageBox.Show(Me, "Existe agendamento para avaliação no dia " & cfr("dt_agenda") & ".  Reagendar para o dia " & Format(dtp_retornoAv2.Value, "dd/MM/yyyy") & "?", "Agendar avaliação", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation)
+                            m = MessageBox.Show(Me, "Existe agendamento para avaliação no dia " & agendamentos("dt_agenda") & ".  Reagendar para o dia " & Format(dtp_retornoAv2.Value, "dd/MM/yyyy") & "?", "Agendar avaliação", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation)
                             If m = DialogResult.Yes Then
                                 strSQL = "UPDATE agenda set dt_agenda = """ & Format(dtp_retornoAv2.Value, "dd/MM/yyyy") & """ WHERE ucase(NM_NOME)='" & lbl_nomeT.Text.ToUpper.Replace("'", "''") & "' And fl_comparecimento=false"
                                 ExecutaSQL(strSQL)
@@ -165,7 +165,7 @@ Partial Public Class Form1
                         End If
                     End If
                 End While
-                If Not cfr.HasRows Then
+                If Not agendamentos.HasRows Then
                     m = MessageBox.Show(Me, "Agendar avaliação para o dia " & Format(dtp_retornoAv2.Value, "dd/MM/yyyy") & "?", "Agendar avaliação", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation)
                     If m = DialogResult.Yes Then
                         Cmd = New OleDbCommand
@@ -178,7 +178,7 @@ Partial Public Class Form1
                         Cmd.ExecuteNonQuery()
                     End If
                 End If
-                cfr.Close()
+                agendamentos.Close()
             End If
 
             dgvTratamento.Rows.Clear()
