@@ -9,18 +9,18 @@ Partial Class Form1
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Form1))
         Me.TabControl1 = New System.Windows.Forms.TabControl()
         Me.TabPage1 = New System.Windows.Forms.TabPage()
-        Me.Button14 = New System.Windows.Forms.Button()
-        Me.Button12 = New System.Windows.Forms.Button()
+        Me.btnPreencherNomeLimpo = New System.Windows.Forms.Button()
+        Me.btnSair = New System.Windows.Forms.Button()
         Me.PictureBox1 = New System.Windows.Forms.PictureBox()
-        Me.Button9 = New System.Windows.Forms.Button()
+        Me.btnImprimirLista = New System.Windows.Forms.Button()
         Me.btnAtualizar = New System.Windows.Forms.Button()
         Me.txtProcura = New System.Windows.Forms.TextBox()
         Me.lblRecordCount = New System.Windows.Forms.Label()
         Me.dgvDados = New System.Windows.Forms.DataGridView()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.TabPage2 = New System.Windows.Forms.TabPage()
-        Me.Button7 = New System.Windows.Forms.Button()
-        Me.Button6 = New System.Windows.Forms.Button()
+        Me.btnProximo = New System.Windows.Forms.Button()
+        Me.btnAnterior = New System.Windows.Forms.Button()
         Me.GroupBox4 = New System.Windows.Forms.GroupBox()
         Me.btnDeletarImagem = New System.Windows.Forms.Button()
         Me.btnProcurar = New System.Windows.Forms.Button()
@@ -31,7 +31,7 @@ Partial Class Form1
         Me.Label13 = New System.Windows.Forms.Label()
         Me.txttelefone = New System.Windows.Forms.TextBox()
         Me.GroupBox2 = New System.Windows.Forms.GroupBox()
-        Me.Button13 = New System.Windows.Forms.Button()
+        Me.btnBuscaCEP = New System.Windows.Forms.Button()
         Me.Label12 = New System.Windows.Forms.Label()
         Me.txtCEP = New System.Windows.Forms.TextBox()
         Me.cbuf = New System.Windows.Forms.ComboBox()
@@ -48,7 +48,7 @@ Partial Class Form1
         Me.txtendereco = New System.Windows.Forms.TextBox()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
         Me.GBIdade = New System.Windows.Forms.GroupBox()
-        Me.Label16 = New System.Windows.Forms.Label()
+        Me.lblIdade = New System.Windows.Forms.Label()
         Me.mskCPF = New System.Windows.Forms.MaskedTextBox()
         Me.mskdtnascimento = New System.Windows.Forms.MaskedTextBox()
         Me.lblId_cadastro = New System.Windows.Forms.Label()
@@ -60,7 +60,7 @@ Partial Class Form1
         Me.Label2 = New System.Windows.Forms.Label()
         Me.txtnomemae = New System.Windows.Forms.TextBox()
         Me.txtnome = New System.Windows.Forms.TextBox()
-        Me.Button8 = New System.Windows.Forms.Button()
+        Me.btnImprimirFicha = New System.Windows.Forms.Button()
         Me.btncancelar = New System.Windows.Forms.Button()
         Me.btnEditar = New System.Windows.Forms.Button()
         Me.btnDeletar = New System.Windows.Forms.Button()
@@ -68,7 +68,7 @@ Partial Class Form1
         Me.btnAdicionar = New System.Windows.Forms.Button()
         Me.TabPage5 = New System.Windows.Forms.TabPage()
         Me.btn_prontuario = New System.Windows.Forms.Button()
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.btnDependente = New System.Windows.Forms.Button()
         Me.Btn_Desencarnados = New System.Windows.Forms.Button()
         Me.Btn_FichaAval = New System.Windows.Forms.Button()
         Me.Btn_FichaCir = New System.Windows.Forms.Button()
@@ -110,7 +110,7 @@ Partial Class Form1
         Me.GroupBox9 = New System.Windows.Forms.GroupBox()
         Me.dgvTratamento = New System.Windows.Forms.DataGridView()
         Me.lbl_nomeT = New System.Windows.Forms.Label()
-        Me.Button11 = New System.Windows.Forms.Button()
+        Me.btnImprimirTratamento = New System.Windows.Forms.Button()
         Me.btnCancelarT = New System.Windows.Forms.Button()
         Me.btnEditarT = New System.Windows.Forms.Button()
         Me.btnExcluirT = New System.Windows.Forms.Button()
@@ -142,12 +142,12 @@ Partial Class Form1
         Me.TrocarSenhaToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ConfiguraçõesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.OpçõesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.PresençaToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.CadastrarUsuárioToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.AtividadesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.AgendaToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.CuraToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.DesobsessãoToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.PresençaToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.PresençaToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.RelatóriosToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ListaAniversariantesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.SobreToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -195,10 +195,10 @@ Partial Class Form1
         '
         'TabPage1
         '
-        Me.TabPage1.Controls.Add(Me.Button14)
-        Me.TabPage1.Controls.Add(Me.Button12)
+        Me.TabPage1.Controls.Add(Me.btnPreencherNomeLimpo)
+        Me.TabPage1.Controls.Add(Me.btnSair)
         Me.TabPage1.Controls.Add(Me.PictureBox1)
-        Me.TabPage1.Controls.Add(Me.Button9)
+        Me.TabPage1.Controls.Add(Me.btnImprimirLista)
         Me.TabPage1.Controls.Add(Me.btnAtualizar)
         Me.TabPage1.Controls.Add(Me.txtProcura)
         Me.TabPage1.Controls.Add(Me.lblRecordCount)
@@ -212,29 +212,29 @@ Partial Class Form1
         Me.TabPage1.Text = "Cadastro"
         Me.TabPage1.UseVisualStyleBackColor = True
         '
-        'Button14
+        'btnPreencherNomeLimpo
         '
-        Me.Button14.Location = New System.Drawing.Point(508, 44)
-        Me.Button14.Name = "Button14"
-        Me.Button14.Size = New System.Drawing.Size(121, 28)
-        Me.Button14.TabIndex = 61
-        Me.Button14.Text = "Preencher nome limpo"
-        Me.Button14.UseVisualStyleBackColor = True
-        Me.Button14.Visible = False
+        Me.btnPreencherNomeLimpo.Location = New System.Drawing.Point(508, 44)
+        Me.btnPreencherNomeLimpo.Name = "btnPreencherNomeLimpo"
+        Me.btnPreencherNomeLimpo.Size = New System.Drawing.Size(121, 28)
+        Me.btnPreencherNomeLimpo.TabIndex = 61
+        Me.btnPreencherNomeLimpo.Text = "Preencher nome limpo"
+        Me.btnPreencherNomeLimpo.UseVisualStyleBackColor = True
+        Me.btnPreencherNomeLimpo.Visible = False
         '
-        'Button12
+        'btnSair
         '
-        Me.Button12.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.Button12.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(222, Byte))
-        Me.Button12.ForeColor = System.Drawing.SystemColors.HotTrack
-        Me.Button12.Image = CType(resources.GetObject("Button12.Image"), System.Drawing.Image)
-        Me.Button12.Location = New System.Drawing.Point(900, 20)
-        Me.Button12.Name = "Button12"
-        Me.Button12.Size = New System.Drawing.Size(88, 29)
-        Me.Button12.TabIndex = 60
-        Me.Button12.Text = "Sair"
-        Me.Button12.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
-        Me.Button12.UseVisualStyleBackColor = True
+        Me.btnSair.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.btnSair.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(222, Byte))
+        Me.btnSair.ForeColor = System.Drawing.SystemColors.HotTrack
+        Me.btnSair.Image = CType(resources.GetObject("Button12.Image"), System.Drawing.Image)
+        Me.btnSair.Location = New System.Drawing.Point(900, 20)
+        Me.btnSair.Name = "btnSair"
+        Me.btnSair.Size = New System.Drawing.Size(88, 29)
+        Me.btnSair.TabIndex = 60
+        Me.btnSair.Text = "Sair"
+        Me.btnSair.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
+        Me.btnSair.UseVisualStyleBackColor = True
         '
         'PictureBox1
         '
@@ -246,19 +246,19 @@ Partial Class Form1
         Me.PictureBox1.TabIndex = 59
         Me.PictureBox1.TabStop = False
         '
-        'Button9
+        'btnImprimirLista
         '
-        Me.Button9.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.Button9.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(222, Byte))
-        Me.Button9.ForeColor = System.Drawing.SystemColors.HotTrack
-        Me.Button9.Image = CType(resources.GetObject("Button9.Image"), System.Drawing.Image)
-        Me.Button9.Location = New System.Drawing.Point(772, 20)
-        Me.Button9.Name = "Button9"
-        Me.Button9.Size = New System.Drawing.Size(88, 29)
-        Me.Button9.TabIndex = 58
-        Me.Button9.Text = "Imprimir"
-        Me.Button9.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
-        Me.Button9.UseVisualStyleBackColor = True
+        Me.btnImprimirLista.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.btnImprimirLista.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(222, Byte))
+        Me.btnImprimirLista.ForeColor = System.Drawing.SystemColors.HotTrack
+        Me.btnImprimirLista.Image = CType(resources.GetObject("Button9.Image"), System.Drawing.Image)
+        Me.btnImprimirLista.Location = New System.Drawing.Point(772, 20)
+        Me.btnImprimirLista.Name = "btnImprimirLista"
+        Me.btnImprimirLista.Size = New System.Drawing.Size(88, 29)
+        Me.btnImprimirLista.TabIndex = 58
+        Me.btnImprimirLista.Text = "Imprimir"
+        Me.btnImprimirLista.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
+        Me.btnImprimirLista.UseVisualStyleBackColor = True
         '
         'btnAtualizar
         '
@@ -322,13 +322,13 @@ Partial Class Form1
         '
         'TabPage2
         '
-        Me.TabPage2.Controls.Add(Me.Button7)
-        Me.TabPage2.Controls.Add(Me.Button6)
+        Me.TabPage2.Controls.Add(Me.btnProximo)
+        Me.TabPage2.Controls.Add(Me.btnAnterior)
         Me.TabPage2.Controls.Add(Me.GroupBox4)
         Me.TabPage2.Controls.Add(Me.GroupBox3)
         Me.TabPage2.Controls.Add(Me.GroupBox2)
         Me.TabPage2.Controls.Add(Me.GroupBox1)
-        Me.TabPage2.Controls.Add(Me.Button8)
+        Me.TabPage2.Controls.Add(Me.btnImprimirFicha)
         Me.TabPage2.Controls.Add(Me.btncancelar)
         Me.TabPage2.Controls.Add(Me.btnEditar)
         Me.TabPage2.Controls.Add(Me.btnDeletar)
@@ -342,23 +342,23 @@ Partial Class Form1
         Me.TabPage2.Text = "Ficha"
         Me.TabPage2.UseVisualStyleBackColor = True
         '
-        'Button7
+        'btnProximo
         '
-        Me.Button7.Location = New System.Drawing.Point(653, 542)
-        Me.Button7.Name = "Button7"
-        Me.Button7.Size = New System.Drawing.Size(88, 26)
-        Me.Button7.TabIndex = 22
-        Me.Button7.Text = ">"
-        Me.Button7.UseVisualStyleBackColor = True
+        Me.btnProximo.Location = New System.Drawing.Point(653, 542)
+        Me.btnProximo.Name = "btnProximo"
+        Me.btnProximo.Size = New System.Drawing.Size(88, 26)
+        Me.btnProximo.TabIndex = 22
+        Me.btnProximo.Text = ">"
+        Me.btnProximo.UseVisualStyleBackColor = True
         '
-        'Button6
+        'btnAnterior
         '
-        Me.Button6.Location = New System.Drawing.Point(559, 542)
-        Me.Button6.Name = "Button6"
-        Me.Button6.Size = New System.Drawing.Size(88, 26)
-        Me.Button6.TabIndex = 21
-        Me.Button6.Text = "<"
-        Me.Button6.UseVisualStyleBackColor = True
+        Me.btnAnterior.Location = New System.Drawing.Point(559, 542)
+        Me.btnAnterior.Name = "btnAnterior"
+        Me.btnAnterior.Size = New System.Drawing.Size(88, 26)
+        Me.btnAnterior.TabIndex = 21
+        Me.btnAnterior.Text = "<"
+        Me.btnAnterior.UseVisualStyleBackColor = True
         '
         'GroupBox4
         '
@@ -454,7 +454,7 @@ Partial Class Form1
         '
         'GroupBox2
         '
-        Me.GroupBox2.Controls.Add(Me.Button13)
+        Me.GroupBox2.Controls.Add(Me.btnBuscaCEP)
         Me.GroupBox2.Controls.Add(Me.Label12)
         Me.GroupBox2.Controls.Add(Me.txtCEP)
         Me.GroupBox2.Controls.Add(Me.cbuf)
@@ -477,14 +477,14 @@ Partial Class Form1
         Me.GroupBox2.TabStop = False
         Me.GroupBox2.Text = "Residência"
         '
-        'Button13
+        'btnBuscaCEP
         '
-        Me.Button13.Location = New System.Drawing.Point(306, 141)
-        Me.Button13.Name = "Button13"
-        Me.Button13.Size = New System.Drawing.Size(95, 20)
-        Me.Button13.TabIndex = 11
-        Me.Button13.Text = "Busca CEP"
-        Me.Button13.UseVisualStyleBackColor = True
+        Me.btnBuscaCEP.Location = New System.Drawing.Point(306, 141)
+        Me.btnBuscaCEP.Name = "btnBuscaCEP"
+        Me.btnBuscaCEP.Size = New System.Drawing.Size(95, 20)
+        Me.btnBuscaCEP.TabIndex = 11
+        Me.btnBuscaCEP.Text = "Busca CEP"
+        Me.btnBuscaCEP.UseVisualStyleBackColor = True
         '
         'Label12
         '
@@ -623,7 +623,7 @@ Partial Class Form1
         '
         'GBIdade
         '
-        Me.GBIdade.Controls.Add(Me.Label16)
+        Me.GBIdade.Controls.Add(Me.lblIdade)
         Me.GBIdade.Location = New System.Drawing.Point(572, 70)
         Me.GBIdade.Name = "GBIdade"
         Me.GBIdade.Size = New System.Drawing.Size(220, 44)
@@ -632,13 +632,13 @@ Partial Class Form1
         Me.GBIdade.Text = "Idade:"
         Me.GBIdade.Visible = False
         '
-        'Label16
+        'lblIdade
         '
-        Me.Label16.AutoSize = True
-        Me.Label16.Location = New System.Drawing.Point(6, 16)
-        Me.Label16.Name = "Label16"
-        Me.Label16.Size = New System.Drawing.Size(0, 13)
-        Me.Label16.TabIndex = 1
+        Me.lblIdade.AutoSize = True
+        Me.lblIdade.Location = New System.Drawing.Point(6, 16)
+        Me.lblIdade.Name = "lblIdade"
+        Me.lblIdade.Size = New System.Drawing.Size(0, 13)
+        Me.lblIdade.TabIndex = 1
         '
         'mskCPF
         '
@@ -737,19 +737,19 @@ Partial Class Form1
         Me.txtnome.Size = New System.Drawing.Size(321, 22)
         Me.txtnome.TabIndex = 0
         '
-        'Button8
+        'btnImprimirFicha
         '
-        Me.Button8.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.Button8.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(222, Byte))
-        Me.Button8.ForeColor = System.Drawing.SystemColors.HotTrack
-        Me.Button8.Image = CType(resources.GetObject("Button8.Image"), System.Drawing.Image)
-        Me.Button8.Location = New System.Drawing.Point(653, 497)
-        Me.Button8.Name = "Button8"
-        Me.Button8.Size = New System.Drawing.Size(88, 29)
-        Me.Button8.TabIndex = 20
-        Me.Button8.Text = "Imprimir"
-        Me.Button8.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
-        Me.Button8.UseVisualStyleBackColor = True
+        Me.btnImprimirFicha.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.btnImprimirFicha.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(222, Byte))
+        Me.btnImprimirFicha.ForeColor = System.Drawing.SystemColors.HotTrack
+        Me.btnImprimirFicha.Image = CType(resources.GetObject("Button8.Image"), System.Drawing.Image)
+        Me.btnImprimirFicha.Location = New System.Drawing.Point(653, 497)
+        Me.btnImprimirFicha.Name = "btnImprimirFicha"
+        Me.btnImprimirFicha.Size = New System.Drawing.Size(88, 29)
+        Me.btnImprimirFicha.TabIndex = 20
+        Me.btnImprimirFicha.Text = "Imprimir"
+        Me.btnImprimirFicha.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
+        Me.btnImprimirFicha.UseVisualStyleBackColor = True
         '
         'btncancelar
         '
@@ -829,7 +829,7 @@ Partial Class Form1
         'TabPage5
         '
         Me.TabPage5.Controls.Add(Me.btn_prontuario)
-        Me.TabPage5.Controls.Add(Me.Button1)
+        Me.TabPage5.Controls.Add(Me.btnDependente)
         Me.TabPage5.Controls.Add(Me.Btn_Desencarnados)
         Me.TabPage5.Controls.Add(Me.Btn_FichaAval)
         Me.TabPage5.Controls.Add(Me.Btn_FichaCir)
@@ -837,7 +837,7 @@ Partial Class Form1
         Me.TabPage5.Controls.Add(Me.GroupBox10)
         Me.TabPage5.Controls.Add(Me.GroupBox9)
         Me.TabPage5.Controls.Add(Me.lbl_nomeT)
-        Me.TabPage5.Controls.Add(Me.Button11)
+        Me.TabPage5.Controls.Add(Me.btnImprimirTratamento)
         Me.TabPage5.Controls.Add(Me.btnCancelarT)
         Me.TabPage5.Controls.Add(Me.btnEditarT)
         Me.TabPage5.Controls.Add(Me.btnExcluirT)
@@ -865,19 +865,19 @@ Partial Class Form1
         Me.btn_prontuario.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
         Me.btn_prontuario.UseVisualStyleBackColor = True
         '
-        'Button1
+        'btnDependente
         '
-        Me.Button1.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.Button1.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button1.ForeColor = System.Drawing.SystemColors.HotTrack
-        Me.Button1.Image = CType(resources.GetObject("Button1.Image"), System.Drawing.Image)
-        Me.Button1.Location = New System.Drawing.Point(869, 366)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(130, 29)
-        Me.Button1.TabIndex = 67
-        Me.Button1.Text = "Dependente"
-        Me.Button1.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.btnDependente.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.btnDependente.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnDependente.ForeColor = System.Drawing.SystemColors.HotTrack
+        Me.btnDependente.Image = CType(resources.GetObject("Button1.Image"), System.Drawing.Image)
+        Me.btnDependente.Location = New System.Drawing.Point(869, 366)
+        Me.btnDependente.Name = "btnDependente"
+        Me.btnDependente.Size = New System.Drawing.Size(130, 29)
+        Me.btnDependente.TabIndex = 67
+        Me.btnDependente.Text = "Dependente"
+        Me.btnDependente.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
+        Me.btnDependente.UseVisualStyleBackColor = True
         '
         'Btn_Desencarnados
         '
@@ -1307,19 +1307,19 @@ Partial Class Form1
         Me.lbl_nomeT.TabIndex = 2
         Me.lbl_nomeT.Text = "[]"
         '
-        'Button11
+        'btnImprimirTratamento
         '
-        Me.Button11.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.Button11.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(222, Byte))
-        Me.Button11.ForeColor = System.Drawing.SystemColors.HotTrack
-        Me.Button11.Image = CType(resources.GetObject("Button11.Image"), System.Drawing.Image)
-        Me.Button11.Location = New System.Drawing.Point(869, 541)
-        Me.Button11.Name = "Button11"
-        Me.Button11.Size = New System.Drawing.Size(130, 29)
-        Me.Button11.TabIndex = 26
-        Me.Button11.Text = "Tratamento"
-        Me.Button11.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
-        Me.Button11.UseVisualStyleBackColor = True
+        Me.btnImprimirTratamento.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.btnImprimirTratamento.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(222, Byte))
+        Me.btnImprimirTratamento.ForeColor = System.Drawing.SystemColors.HotTrack
+        Me.btnImprimirTratamento.Image = CType(resources.GetObject("Button11.Image"), System.Drawing.Image)
+        Me.btnImprimirTratamento.Location = New System.Drawing.Point(869, 541)
+        Me.btnImprimirTratamento.Name = "btnImprimirTratamento"
+        Me.btnImprimirTratamento.Size = New System.Drawing.Size(130, 29)
+        Me.btnImprimirTratamento.TabIndex = 26
+        Me.btnImprimirTratamento.Text = "Tratamento"
+        Me.btnImprimirTratamento.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
+        Me.btnImprimirTratamento.UseVisualStyleBackColor = True
         '
         'btnCancelarT
         '
@@ -1634,7 +1634,7 @@ Partial Class Form1
         '
         'MenuStrip1
         '
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ArquivoToolStripMenuItem, Me.ConfiguraçõesToolStripMenuItem, Me.PresençaToolStripMenuItem, Me.RelatóriosToolStripMenuItem, Me.SobreToolStripMenuItem})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ArquivoToolStripMenuItem, Me.ConfiguraçõesToolStripMenuItem, Me.AtividadesToolStripMenuItem, Me.RelatóriosToolStripMenuItem, Me.SobreToolStripMenuItem})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(1100, 24)
@@ -1662,7 +1662,7 @@ Partial Class Form1
         '
         'ConfiguraçõesToolStripMenuItem
         '
-        Me.ConfiguraçõesToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OpçõesToolStripMenuItem, Me.ToolStripMenuItem1})
+        Me.ConfiguraçõesToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OpçõesToolStripMenuItem, Me.CadastrarUsuárioToolStripMenuItem})
         Me.ConfiguraçõesToolStripMenuItem.Name = "ConfiguraçõesToolStripMenuItem"
         Me.ConfiguraçõesToolStripMenuItem.Size = New System.Drawing.Size(96, 20)
         Me.ConfiguraçõesToolStripMenuItem.Text = "Configurações"
@@ -1673,18 +1673,18 @@ Partial Class Form1
         Me.OpçõesToolStripMenuItem.Size = New System.Drawing.Size(167, 22)
         Me.OpçõesToolStripMenuItem.Text = "Opções"
         '
-        'ToolStripMenuItem1
+        'CadastrarUsuárioToolStripMenuItem
         '
-        Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
-        Me.ToolStripMenuItem1.Size = New System.Drawing.Size(167, 22)
-        Me.ToolStripMenuItem1.Text = "Cadastrar Usuário"
+        Me.CadastrarUsuárioToolStripMenuItem.Name = "CadastrarUsuárioToolStripMenuItem"
+        Me.CadastrarUsuárioToolStripMenuItem.Size = New System.Drawing.Size(167, 22)
+        Me.CadastrarUsuárioToolStripMenuItem.Text = "Cadastrar Usuário"
         '
-        'PresençaToolStripMenuItem
+        'AtividadesToolStripMenuItem
         '
-        Me.PresençaToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AgendaToolStripMenuItem, Me.CuraToolStripMenuItem, Me.DesobsessãoToolStripMenuItem, Me.PresençaToolStripMenuItem1})
-        Me.PresençaToolStripMenuItem.Name = "PresençaToolStripMenuItem"
-        Me.PresençaToolStripMenuItem.Size = New System.Drawing.Size(74, 20)
-        Me.PresençaToolStripMenuItem.Text = "Atividades"
+        Me.AtividadesToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AgendaToolStripMenuItem, Me.CuraToolStripMenuItem, Me.DesobsessãoToolStripMenuItem, Me.PresençaToolStripMenuItem})
+        Me.AtividadesToolStripMenuItem.Name = "AtividadesToolStripMenuItem"
+        Me.AtividadesToolStripMenuItem.Size = New System.Drawing.Size(74, 20)
+        Me.AtividadesToolStripMenuItem.Text = "Atividades"
         '
         'AgendaToolStripMenuItem
         '
@@ -1704,11 +1704,11 @@ Partial Class Form1
         Me.DesobsessãoToolStripMenuItem.Size = New System.Drawing.Size(202, 22)
         Me.DesobsessãoToolStripMenuItem.Text = "Desobsessão"
         '
-        'PresençaToolStripMenuItem1
+        'PresençaToolStripMenuItem
         '
-        Me.PresençaToolStripMenuItem1.Name = "PresençaToolStripMenuItem1"
-        Me.PresençaToolStripMenuItem1.Size = New System.Drawing.Size(202, 22)
-        Me.PresençaToolStripMenuItem1.Text = "Presença"
+        Me.PresençaToolStripMenuItem.Name = "PresençaToolStripMenuItem"
+        Me.PresençaToolStripMenuItem.Size = New System.Drawing.Size(202, 22)
+        Me.PresençaToolStripMenuItem.Text = "Presença"
         '
         'RelatóriosToolStripMenuItem
         '

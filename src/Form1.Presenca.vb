@@ -70,7 +70,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Button7_Click(sender As System.Object, e As System.EventArgs) Handles Button7.Click
+    Private Sub btnProximo_Click(sender As System.Object, e As System.EventArgs) Handles btnProximo.Click
         apresenta_ficha("prox")
         limpar_tratamento()
     End Sub
@@ -169,7 +169,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Button6_Click(sender As System.Object, e As System.EventArgs) Handles Button6.Click
+    Private Sub btnAnterior_Click(sender As System.Object, e As System.EventArgs) Handles btnAnterior.Click
         apresenta_ficha("ant")
         limpar_tratamento()
     End Sub
@@ -277,7 +277,7 @@ Partial Public Class Form1
         msk_hroperacao.Clear()
     End Sub
 
-    Private Sub Button8_Click(sender As System.Object, e As System.EventArgs) Handles Button8.Click
+    Private Sub btnImprimirFicha_Click(sender As System.Object, e As System.EventArgs) Handles btnImprimirFicha.Click
         Form2.Text = "Ficha"
         Dim pFieldS As New ParameterFields()
         Dim pField As New ParameterField
@@ -301,7 +301,7 @@ Partial Public Class Form1
         Form2.CrystalReportViewer1.ResetText()
     End Sub
 
-    Private Sub Button9_Click(sender As System.Object, e As System.EventArgs) Handles Button9.Click
+    Private Sub btnImprimirLista_Click(sender As System.Object, e As System.EventArgs) Handles btnImprimirLista.Click
         Form2.Text = "Cadastro"
 
         If txtProcura.Text <> "" Then
@@ -342,7 +342,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub PresençaToolStripMenuItem1_Click_1(sender As System.Object, e As System.EventArgs) Handles PresençaToolStripMenuItem1.Click
+    Private Sub PresençaToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles PresençaToolStripMenuItem.Click
         Form4.ShowDialog()
     End Sub
 

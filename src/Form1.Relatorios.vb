@@ -63,7 +63,7 @@ Partial Public Class Form1
         Btn_Desencarnados.Enabled = True
     End Sub
 
-    Private Sub Button12_Click_1(sender As Object, e As EventArgs) Handles Button12.Click
+    Private Sub btnSair_Click(sender As Object, e As EventArgs) Handles btnSair.Click
         Dim resultm As DialogResult
         resultm = MessageBox.Show(Me, "Tem certeza que deseja sair?", "Sair", MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
         ' Answering No leaves the form and the connection as they are.
@@ -77,7 +77,7 @@ Partial Public Class Form1
         Application.Exit()
     End Sub
 
-    Private Sub ToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem1.Click
+    Private Sub CadastrarUsuárioToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CadastrarUsuárioToolStripMenuItem.Click
         Form8.ShowDialog()
     End Sub
 
@@ -106,11 +106,11 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub Button13_Click(sender As Object, e As EventArgs) Handles Button13.Click
+    Private Sub btnBuscaCEP_Click(sender As Object, e As EventArgs) Handles btnBuscaCEP.Click
         Form10.ShowDialog()
     End Sub
 
-    Private Sub Button14_Click(sender As Object, e As EventArgs) Handles Button14.Click
+    Private Sub btnPreencherNomeLimpo_Click(sender As Object, e As EventArgs) Handles btnPreencherNomeLimpo.Click
         ' transferir somente nome normalizado 
         strSQL = "select id_cadastro, nm_nome from cadastro "
 
@@ -395,9 +395,9 @@ Partial Public Class Form1
             If mskdtnascimento.MaskFull = True Then
                 ' Age is calculated only once the mask is full. If CDate throws on an impossible
                 ' date, the label keeps its previous text and a message is shown.
-                Label16.Text = CalculaIdade(CDate(mskdtnascimento.Text))
+                lblIdade.Text = CalculaIdade(CDate(mskdtnascimento.Text))
             Else
-                Label16.Text = ""
+                lblIdade.Text = ""
             End If
         Catch ex As Exception
             MessageBox.Show("Data de nascimento inválida.")
@@ -412,7 +412,7 @@ Partial Public Class Form1
         FrmCuraIrrPrece.ShowDialog()
     End Sub
 
-    Private Sub Button1_Click_1(sender As Object, e As EventArgs) Handles Button1.Click
+    Private Sub btnDependente_Click(sender As Object, e As EventArgs) Handles btnDependente.Click
         If lbl_nomeT.Text = "[]" Or lbl_nomeT.Text = "" Then
             Exit Sub
         End If

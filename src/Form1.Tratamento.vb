@@ -232,7 +232,7 @@ Partial Public Class Form1
         limpar_tratamento()
     End Sub
 
-    Private Sub Button11_Click(sender As Object, e As EventArgs) Handles Button11.Click
+    Private Sub btnImprimirTratamento_Click(sender As Object, e As EventArgs) Handles btnImprimirTratamento.Click
         If dgvTratamento.Rows.Count = 0 Then Exit Sub
         Form2.Text = "Tratamento"
         Form2.CrystalReportViewer1.ReportSource = LocalBanco & "Tratamento.rpt"

@@ -75,8 +75,8 @@ Partial Public Class Form1
     Friend WithEvents lblId_cadastro As Label
     Friend WithEvents btncancelar As Button
     Friend WithEvents TabPage4 As TabPage
-    Friend WithEvents Button7 As Button
-    Friend WithEvents Button6 As Button
+    Friend WithEvents btnProximo As Button
+    Friend WithEvents btnAnterior As Button
     ''' <summary>
     ''' The Text of a MaskedTextBox depends on TextMaskFormat, which decides whether mask literals
     ''' and prompt characters are included. Check that setting before parsing the date or comparing
@@ -88,8 +88,8 @@ Partial Public Class Form1
     ''' MaskCompleted when a full entry is required.
     ''' </summary>
     Friend WithEvents mskCPF As MaskedTextBox
-    Friend WithEvents Button8 As Button
-    Friend WithEvents Button9 As Button
+    Friend WithEvents btnImprimirFicha As Button
+    Friend WithEvents btnImprimirLista As Button
     Friend WithEvents GroupBox7 As GroupBox
     Friend WithEvents dgvpresenca As DataGridView
     Friend WithEvents lbl_nomeP As Label
@@ -97,16 +97,16 @@ Partial Public Class Form1
     Friend WithEvents MenuStrip1 As MenuStrip
     Friend WithEvents ArquivoToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents ConfiguraçõesToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents AtividadesToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents PresençaToolStripMenuItem As ToolStripMenuItem
-    Friend WithEvents PresençaToolStripMenuItem1 As ToolStripMenuItem
     Friend WithEvents RelatóriosToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents SairToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents Btn_Desencarnados As Button
     Friend WithEvents GBIdade As GroupBox
-    Friend WithEvents Label16 As Label
+    Friend WithEvents lblIdade As Label
     Friend WithEvents CuraToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents DesobsessãoToolStripMenuItem As ToolStripMenuItem
-    Friend WithEvents Button1 As Button
+    Friend WithEvents btnDependente As Button
     Friend WithEvents btn_prontuario As Button
     ''' <summary>
     ''' Value is a Decimal and must stay between Minimum and Maximum. Setting it outside that range
@@ -171,13 +171,13 @@ Partial Public Class Form1
     Friend WithEvents mskhrqui As MaskedTextBox
     Friend WithEvents mskhrqua As MaskedTextBox
     Friend WithEvents mskhrter As MaskedTextBox
-    Friend WithEvents Button11 As Button
+    Friend WithEvents btnImprimirTratamento As Button
     Friend WithEvents chkOmbroAmigo As CheckBox
-    Friend WithEvents Button12 As Button
-    Friend WithEvents ToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents btnSair As Button
+    Friend WithEvents CadastrarUsuárioToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents TrocarSenhaToolStripMenuItem As ToolStripMenuItem
-    Friend WithEvents Button13 As Button
-    Friend WithEvents Button14 As Button
+    Friend WithEvents btnBuscaCEP As Button
+    Friend WithEvents btnPreencherNomeLimpo As Button
     Friend WithEvents btn_cancelarP As Button
     Friend WithEvents dtp_retornoAv2 As DateTimePicker
     Friend WithEvents dtp_inicioT2 As DateTimePicker

@@ -27,13 +27,13 @@ Partial Class Form5
         Me.btn_ok = New System.Windows.Forms.Button()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.txt_localbanco = New System.Windows.Forms.TextBox()
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.btnLocalBanco = New System.Windows.Forms.Button()
         Me.Label3 = New System.Windows.Forms.Label()
         Me.txt_localCEPS = New System.Windows.Forms.TextBox()
-        Me.Button2 = New System.Windows.Forms.Button()
+        Me.btnLocalCEPS = New System.Windows.Forms.Button()
         Me.Label4 = New System.Windows.Forms.Label()
         Me.txt_localbackup = New System.Windows.Forms.TextBox()
-        Me.Button3 = New System.Windows.Forms.Button()
+        Me.btnCriarLocal = New System.Windows.Forms.Button()
         Me.chk_idade = New System.Windows.Forms.CheckBox()
         Me.Label5 = New System.Windows.Forms.Label()
         Me.cbdestaque = New System.Windows.Forms.ComboBox()
@@ -80,14 +80,14 @@ Partial Class Form5
         Me.txt_localbanco.Size = New System.Drawing.Size(245, 20)
         Me.txt_localbanco.TabIndex = 4
         '
-        'Button1
+        'btnLocalBanco
         '
-        Me.Button1.Location = New System.Drawing.Point(282, 183)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(64, 19)
-        Me.Button1.TabIndex = 5
-        Me.Button1.Text = "Localizar"
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.btnLocalBanco.Location = New System.Drawing.Point(282, 183)
+        Me.btnLocalBanco.Name = "btnLocalBanco"
+        Me.btnLocalBanco.Size = New System.Drawing.Size(64, 19)
+        Me.btnLocalBanco.TabIndex = 5
+        Me.btnLocalBanco.Text = "Localizar"
+        Me.btnLocalBanco.UseVisualStyleBackColor = True
         '
         'Label3
         '
@@ -105,14 +105,14 @@ Partial Class Form5
         Me.txt_localCEPS.Size = New System.Drawing.Size(242, 20)
         Me.txt_localCEPS.TabIndex = 7
         '
-        'Button2
+        'btnLocalCEPS
         '
-        Me.Button2.Location = New System.Drawing.Point(282, 244)
-        Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(64, 19)
-        Me.Button2.TabIndex = 8
-        Me.Button2.Text = "Localizar"
-        Me.Button2.UseVisualStyleBackColor = True
+        Me.btnLocalCEPS.Location = New System.Drawing.Point(282, 244)
+        Me.btnLocalCEPS.Name = "btnLocalCEPS"
+        Me.btnLocalCEPS.Size = New System.Drawing.Size(64, 19)
+        Me.btnLocalCEPS.TabIndex = 8
+        Me.btnLocalCEPS.Text = "Localizar"
+        Me.btnLocalCEPS.UseVisualStyleBackColor = True
         '
         'Label4
         '
@@ -130,14 +130,14 @@ Partial Class Form5
         Me.txt_localbackup.Size = New System.Drawing.Size(242, 20)
         Me.txt_localbackup.TabIndex = 10
         '
-        'Button3
+        'btnCriarLocal
         '
-        Me.Button3.Location = New System.Drawing.Point(282, 306)
-        Me.Button3.Name = "Button3"
-        Me.Button3.Size = New System.Drawing.Size(64, 19)
-        Me.Button3.TabIndex = 11
-        Me.Button3.Text = "Criar local"
-        Me.Button3.UseVisualStyleBackColor = True
+        Me.btnCriarLocal.Location = New System.Drawing.Point(282, 306)
+        Me.btnCriarLocal.Name = "btnCriarLocal"
+        Me.btnCriarLocal.Size = New System.Drawing.Size(64, 19)
+        Me.btnCriarLocal.TabIndex = 11
+        Me.btnCriarLocal.Text = "Criar local"
+        Me.btnCriarLocal.UseVisualStyleBackColor = True
         '
         'chk_idade
         '
@@ -175,13 +175,13 @@ Partial Class Form5
         Me.Controls.Add(Me.cbdestaque)
         Me.Controls.Add(Me.Label5)
         Me.Controls.Add(Me.chk_idade)
-        Me.Controls.Add(Me.Button3)
+        Me.Controls.Add(Me.btnCriarLocal)
         Me.Controls.Add(Me.txt_localbackup)
         Me.Controls.Add(Me.Label4)
-        Me.Controls.Add(Me.Button2)
+        Me.Controls.Add(Me.btnLocalCEPS)
         Me.Controls.Add(Me.txt_localCEPS)
         Me.Controls.Add(Me.Label3)
-        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.btnLocalBanco)
         Me.Controls.Add(Me.txt_localbanco)
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.btn_ok)
@@ -198,13 +198,13 @@ Partial Class Form5
     Friend WithEvents btn_ok As System.Windows.Forms.Button
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents txt_localbanco As System.Windows.Forms.TextBox
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents btnLocalBanco As System.Windows.Forms.Button
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents txt_localCEPS As System.Windows.Forms.TextBox
-    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents btnLocalCEPS As System.Windows.Forms.Button
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents txt_localbackup As System.Windows.Forms.TextBox
-    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents btnCriarLocal As System.Windows.Forms.Button
     Friend WithEvents chk_idade As System.Windows.Forms.CheckBox
     Friend WithEvents Label5 As System.Windows.Forms.Label
     Friend WithEvents cbdestaque As System.Windows.Forms.ComboBox

@@ -64,7 +64,7 @@ Public Class Form5
         Me.Close()
     End Sub
 
-    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
+    Private Sub btnLocalBanco_Click(sender As System.Object, e As System.EventArgs) Handles btnLocalBanco.Click
         Dim openFileDialog = New OpenFileDialog()
         openFileDialog.Title = "Localização do banco"
         openFileDialog.FileName = "Nome Arquivo"
@@ -88,7 +88,7 @@ Public Class Form5
         End If
     End Sub
 
-    Private Sub Button2_Click(sender As System.Object, e As System.EventArgs) Handles Button2.Click
+    Private Sub btnLocalCEPS_Click(sender As System.Object, e As System.EventArgs) Handles btnLocalCEPS.Click
         Dim openFileDialog = New OpenFileDialog()
 
         openFileDialog.Title = "Localização do banco"
@@ -110,7 +110,7 @@ Public Class Form5
         End If
     End Sub
 
-    Private Sub Button3_Click(sender As System.Object, e As System.EventArgs) Handles Button3.Click
+    Private Sub btnCriarLocal_Click(sender As System.Object, e As System.EventArgs) Handles btnCriarLocal.Click
         Try
             Dim DiretorioBackup As System.IO.DirectoryInfo = New System.IO.DirectoryInfo(txt_localbackup.Text)
             If DiretorioBackup.Exists = False Then

@@ -28,7 +28,7 @@ Partial Class FrmDesobsessao
         Me.txt_busca = New System.Windows.Forms.TextBox()
         Me.btn_imprimir = New System.Windows.Forms.Button()
         Me.lblrecord = New System.Windows.Forms.Label()
-        Me.Button12 = New System.Windows.Forms.Button()
+        Me.btnSair = New System.Windows.Forms.Button()
         CType(Me.dgvDesobsessao, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
@@ -85,26 +85,26 @@ Partial Class FrmDesobsessao
         Me.lblrecord.TabIndex = 61
         Me.lblrecord.Text = "[]"
         '
-        'Button12
+        'btnSair
         '
-        Me.Button12.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.Button12.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(222, Byte))
-        Me.Button12.ForeColor = System.Drawing.SystemColors.HotTrack
-        Me.Button12.Image = CType(resources.GetObject("Button12.Image"), System.Drawing.Image)
-        Me.Button12.Location = New System.Drawing.Point(700, 26)
-        Me.Button12.Name = "Button12"
-        Me.Button12.Size = New System.Drawing.Size(88, 29)
-        Me.Button12.TabIndex = 62
-        Me.Button12.Text = "Sair"
-        Me.Button12.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
-        Me.Button12.UseVisualStyleBackColor = True
+        Me.btnSair.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.btnSair.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(222, Byte))
+        Me.btnSair.ForeColor = System.Drawing.SystemColors.HotTrack
+        Me.btnSair.Image = CType(resources.GetObject("Button12.Image"), System.Drawing.Image)
+        Me.btnSair.Location = New System.Drawing.Point(700, 26)
+        Me.btnSair.Name = "btnSair"
+        Me.btnSair.Size = New System.Drawing.Size(88, 29)
+        Me.btnSair.TabIndex = 62
+        Me.btnSair.Text = "Sair"
+        Me.btnSair.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
+        Me.btnSair.UseVisualStyleBackColor = True
         '
         'FrmDesobsessao
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(800, 450)
-        Me.Controls.Add(Me.Button12)
+        Me.Controls.Add(Me.btnSair)
         Me.Controls.Add(Me.lblrecord)
         Me.Controls.Add(Me.btn_imprimir)
         Me.Controls.Add(Me.txt_busca)
@@ -123,5 +123,5 @@ Partial Class FrmDesobsessao
     Friend WithEvents txt_busca As TextBox
     Friend WithEvents btn_imprimir As Button
     Friend WithEvents lblrecord As Label
-    Friend WithEvents Button12 As Button
+    Friend WithEvents btnSair As Button
 End Class

@@ -151,7 +151,7 @@ Public Class FrmDesobsessao
         Form2.CrystalReportViewer1.SelectionFormula = ""
     End Sub
 
-    Private Sub Button12_Click(sender As Object, e As EventArgs) Handles Button12.Click
+    Private Sub btnSair_Click(sender As Object, e As EventArgs) Handles btnSair.Click
         ' While the button is being clicked, the active form is this one.
         Form.ActiveForm.Close()
     End Sub

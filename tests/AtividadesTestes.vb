@@ -105,7 +105,7 @@ Public Class AtividadesTestes
                         f1.chkCirurgia.Checked = True
                         Responder(Sub() f1.btn_salvarP.PerformClick(), DialogResult.OK)
                     End Sub)
-        NaInterface(Sub() Responder(Sub() Forms.Form1.PresençaToolStripMenuItem1.PerformClick(), CType(
+        NaInterface(Sub() Responder(Sub() Forms.Form1.PresençaToolStripMenuItem.PerformClick(), CType(
             Sub(janela)
                 Dim f = CType(janela, Form4)
                 Assert.Equal({"ANA LIMA", "00001", True, False}, {f.dgvGeral(1, 0).Value, f.dgvGeral(2, 0).Value, f.dgvGeral(4, 0).Value, f.dgvGeral(3, 0).Value})

@@ -32,13 +32,13 @@ Public Class CadastroTestes
             AbrirFicha(f.TabPage1)
             Disparar(f.dgvDados, "OnDoubleClick", EventArgs.Empty)
             Assert.Same(f.TabPage2, f.TabControl1.SelectedTab)
-            Assert.Equal({"00001", "Ana", "02/05/1990", "529.982.247-25", "FEM", CalculaIdade(#5/2/1990#)}, {f.lblId_cadastro.Text, f.txtnome.Text, f.mskdtnascimento.Text, f.mskCPF.Text, f.cbsexo.Text, f.Label16.Text})
+            Assert.Equal({"00001", "Ana", "02/05/1990", "529.982.247-25", "FEM", CalculaIdade(#5/2/1990#)}, {f.lblId_cadastro.Text, f.txtnome.Text, f.mskdtnascimento.Text, f.mskCPF.Text, f.cbsexo.Text, f.lblIdade.Text})
             Assert.Equal({True, 2, 1, 1}, {f.GBIdade.Visible, f.picImagem.Image.Width, f.dgvTratamento.RowCount, f.dgvpresenca.RowCount})
-            f.Button7.PerformClick()
+            f.btnProximo.PerformClick()
             Assert.Equal({"Bia", 1, 0}, {f.txtnome.Text, f.picImagem.Image.Width, f.dgvTratamento.RowCount})
             ' Birthday tomorrow: one month short of a year, never 12 months.
-            Assert.StartsWith("29 anos, 11 meses e ", f.Label16.Text)
-            f.Button6.PerformClick()
+            Assert.StartsWith("29 anos, 11 meses e ", f.lblIdade.Text)
+            f.btnAnterior.PerformClick()
             Assert.Equal("Ana", f.txtnome.Text)
         End Sub)
     End Sub
@@ -114,8 +114,8 @@ Public Class CadastroTestes
         Iniciar()
         Consultar("INSERT INTO cadastro (nm_nome) VALUES ('João Araújo'), ('Zé')")
         NaInterface(Sub()
-            Forms.Form1.Button14.Visible = True
-            Forms.Form1.Button14.PerformClick()
+            Forms.Form1.btnPreencherNomeLimpo.Visible = True
+            Forms.Form1.btnPreencherNomeLimpo.PerformClick()
         End Sub)
         Assert.Equal({"Joao Araujo", "Ze"}, Consultar("SELECT nm_nome_l FROM cadastro ORDER BY id_cadastro").Select(Function(l) l(0)))
     End Sub

@@ -18,7 +18,7 @@ Public Class CepTestes
                     End Sub
                 form1.TabControl1.SelectedIndex = 1
                 form1.btnAdicionar.PerformClick()
-                Assert.Equal({"Form10"}, Responder(Sub() form1.Button13.PerformClick(), buscar))
+                Assert.Equal({"Form10"}, Responder(Sub() form1.btnBuscaCEP.PerformClick(), buscar))
                 Assert.Equal({"20040020", "Avenida Rio Branco", "Centro", "Rio de Janeiro", "RJ"},
                              {form1.txtCEP.Text, form1.txtendereco.Text, form1.txtbairro.Text, form1.txtcidade.Text, form1.cbuf.Text})
                 Assert.False(Forms.Form10.Visible)

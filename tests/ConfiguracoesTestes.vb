@@ -101,7 +101,7 @@ Public Class ConfiguracoesTestes
                     Dim form1 = Forms.Form1
                     Dim sair As Action =
                         Sub()
-                            form1.Button12.PerformClick()
+                            form1.btnSair.PerformClick()
                             form1.SairToolStripMenuItem.PerformClick()
                         End Sub
                     Assert.Equal({"Tem certeza que deseja sair?", "Tem certeza que deseja sair?"}, Responder(sair, DialogResult.No, DialogResult.No))

@@ -79,7 +79,7 @@ Public Class ParentesTestes
     Public Sub Dependentes_inclui_edita_reabre_e_exclui()
         AbrirBruno()
         Dim recusa As List(Of String) = Nothing
-        Dim vistos = Abrir(Of FrmDependente)(Function() Forms.Form1.Button1,
+        Dim vistos = Abrir(Of FrmDependente)(Function() Forms.Form1.btnDependente,
             Sub(f)
                 recusa = ResponderSobre(Sub() f.btn_salvar.PerformClick(), DialogResult.OK)
                 f.txt_nome.Text = "Carla" : f.cb_afinidade.SelectedIndex = 2 : f.chk_prece.Checked = True : f.chk_irradiacao.Checked = True
@@ -97,7 +97,7 @@ Public Class ParentesTestes
                      Consultar("SELECT id_dependente, nm_nome, id_afinidade, fl_prece, fl_cura, fl_irradiacao FROM dependente WHERE id_cadastro = 2 ORDER BY id_dependente"))
 
         Dim nome = "", lista = ""
-        Abrir(Of FrmDependente)(Function() Forms.Form1.Button1,
+        Abrir(Of FrmDependente)(Function() Forms.Form1.btnDependente,
             Sub(f)
                 nome = f.lblnome.Text
                 lista = String.Join(";", f.dgvDependente.Rows.Cast(Of DataGridViewRow).Select(Function(l) String.Join(" ", l.Cells.Cast(Of DataGridViewCell).Select(Function(c) c.Value))))
@@ -110,7 +110,7 @@ Public Class ParentesTestes
 
         ' Opened for Ana, the form shows her (no) dependents, not Bruno's.
         NaInterface(Sub() Forms.Form1.dgvDados.CurrentCell = Forms.Form1.dgvDados(0, 0))
-        Abrir(Of FrmDependente)(Function() Forms.Form1.Button1, Sub(f) lista = f.lblnome.Text & " " & f.lblrecord.Text)
+        Abrir(Of FrmDependente)(Function() Forms.Form1.btnDependente, Sub(f) lista = f.lblnome.Text & " " & f.lblrecord.Text)
         Assert.Equal("ANA [Total : 0 registros]", lista)
     End Sub
 

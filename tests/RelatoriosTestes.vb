@@ -34,19 +34,19 @@ Public Class RelatoriosTestes
         Iniciar()
         NaInterface(Sub()
             Forms.Form1.txtProcura.Text = "joão"
-            Assert.Equal({"Relatório: " & LocalBanco & "Lista.rpt", "Fórmula de seleção: {CADASTRO.nm_nome_l} Like '*JOAO*'"}, Relatorio(Sub() Forms.Form1.Button9.PerformClick()).Take(2))
+            Assert.Equal({"Relatório: " & LocalBanco & "Lista.rpt", "Fórmula de seleção: {CADASTRO.nm_nome_l} Like '*JOAO*'"}, Relatorio(Sub() Forms.Form1.btnImprimirLista.PerformClick()).Take(2))
         End Sub)
     End Sub
 
     <Fact>
     Public Sub Imprimir_da_ficha()
-        Dim linhas = DaFicha(Function(f) f.TabPage2, Function(f) f.Button8)
+        Dim linhas = DaFicha(Function(f) f.TabPage2, Function(f) f.btnImprimirFicha)
         Assert.Equal({"Relatório: " & LocalBanco & "Ficha.rpt", DaAna, "Parâmetros:", "  pimagem = " & caminhoImagens}, linhas)
     End Sub
 
     <Fact>
     Public Sub Tratamento()
-        Dim linhas = DaFicha(Function(f) f.TabPage5, Function(f) f.Button11).Take(2)
+        Dim linhas = DaFicha(Function(f) f.TabPage5, Function(f) f.btnImprimirTratamento).Take(2)
         Assert.Equal({"Relatório: " & LocalBanco & "Tratamento.rpt", DaAna}, linhas)
     End Sub
 
@@ -70,7 +70,7 @@ Public Class RelatoriosTestes
 
     <Fact>
     Public Sub Ficha_cirurgica_depois_da_ficha_sem_a_formula_dela()
-        DaFicha(Function(f) f.TabPage2, Function(f) f.Button8)
+        DaFicha(Function(f) f.TabPage2, Function(f) f.btnImprimirFicha)
         NaInterface(Sub()
             Dim f = Forms.Form1
             f.TabControl1.SelectedTab = f.TabPage5

@@ -50,7 +50,7 @@ Public Class UsuariosTestes
     Public Sub Cadastrar_usuario_lista_inclui_exclui_e_o_usuario_entra_sem_configuracoes()
         Iniciar()
         Dim linhas As New List(Of String)
-        NaInterface(Sub() Responder(Sub() Forms.Form1.ToolStripMenuItem1.PerformClick(),
+        NaInterface(Sub() Responder(Sub() Forms.Form1.CadastrarUsuárioToolStripMenuItem.PerformClick(),
             CType(Sub(f)
                       Dim form8 = CType(f, Form8)
                       For Each dados In {New Object() {"joao", "s1", 0}, New Object() {"maria", "s2", 1}}
@@ -85,7 +85,7 @@ Public Class UsuariosTestes
     Public Sub Cadastrar_usuario_recusa_campo_vazio_senhas_diferentes_e_nome_existente()
         Iniciar()
         Dim mensagens As New List(Of String)
-        NaInterface(Sub() Responder(Sub() Forms.Form1.ToolStripMenuItem1.PerformClick(),
+        NaInterface(Sub() Responder(Sub() Forms.Form1.CadastrarUsuárioToolStripMenuItem.PerformClick(),
             CType(Sub(f)
                       Dim form8 = CType(f, Form8)
                       For Each dados In {({"joao", "s1", ""}), ({"joao", "s1", "s2"}), ({"admin", "s1", "s1"})}
