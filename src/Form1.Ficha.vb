@@ -207,8 +207,7 @@ Partial Public Class Form1
             If File.Exists(caminhoImagens & PicName.ToString) Then
 
                 streamPic = File.OpenRead(caminhoImagens & PicName.ToString)
-                Dim picC As System.Drawing.Image = New System.Drawing.Bitmap(System.Drawing.Image.FromStream(streamPic))
-                picImagem.Image = picC
+                picImagem.Image = New System.Drawing.Bitmap(System.Drawing.Image.FromStream(streamPic))
 
                 originalNomeImagem = caminhoImagens & PicName.ToString
                 novoNomeArquivo = originalNomeImagem
@@ -216,8 +215,7 @@ Partial Public Class Form1
             Else
 
                 streamPic = File.OpenRead(caminhoImagens & "people.png")
-                Dim picC As System.Drawing.Image = New System.Drawing.Bitmap(System.Drawing.Image.FromStream(streamPic))
-                picImagem.Image = picC
+                picImagem.Image = New System.Drawing.Bitmap(System.Drawing.Image.FromStream(streamPic))
 
                 originalNomeImagem = ""
                 novoNomeArquivo = ""
@@ -227,8 +225,7 @@ Partial Public Class Form1
         Else
 
             streamPic = File.OpenRead(caminhoImagens & "people.png")
-            Dim picC As System.Drawing.Image = New System.Drawing.Bitmap(System.Drawing.Image.FromStream(streamPic))
-            picImagem.Image = picC
+            picImagem.Image = New System.Drawing.Bitmap(System.Drawing.Image.FromStream(streamPic))
             originalNomeImagem = ""
             novoNomeArquivo = ""
 

@@ -58,7 +58,7 @@ Partial Public Class Form1
                     .Rows(linha).Cells(6).Value = dados.Item("fl_corrente")
                     ' Both dates come formatted as dd/mm/yyyy, so equal text means the attendance
                     ' fell on the treatment's start date.
-                    .Rows(linha).Cells(7).Value = IIf(dados.Item("DT_TRATAMENTO").ToString = dados.Item("dt_presenca").ToString, True, False)
+                    .Rows(linha).Cells(7).Value = (dados.Item("DT_TRATAMENTO").ToString = dados.Item("dt_presenca").ToString)
                 End With
                 linha += 1
             Loop

@@ -25,19 +25,19 @@ Partial Public Class Form1
         ' chk_cirurgia_CheckedChanged, which resets Num_cirurgia to 0, so setting the count first
         ' would be wiped out. DBNull is mapped to 0 before the comparison, and the box is ticked
         ' only for a count above 0.
-        chk_cirurgia.Checked = IIf(IIf(IsDBNull(dgvTratamento.Item(4, dgvTratamento.CurrentRow.Index).Value), 0, dgvTratamento.Item(4, dgvTratamento.CurrentRow.Index).Value) > 0, True, False)
+        chk_cirurgia.Checked = IIf(IsDBNull(dgvTratamento.Item(4, dgvTratamento.CurrentRow.Index).Value), 0, dgvTratamento.Item(4, dgvTratamento.CurrentRow.Index).Value) > 0
         Num_cirurgia.Value = IIf(IsDBNull(dgvTratamento.Item(4, dgvTratamento.CurrentRow.Index).Value), 0, dgvTratamento.Item(4, dgvTratamento.CurrentRow.Index).Value)
 
         ' Same order as above: checkbox first, then count, because chk_cirurgiaD_CheckedChanged
         ' zeroes Num_cirdist.
-        chk_cirurgiaD.Checked = IIf(IIf(IsDBNull(dgvTratamento.Item(5, dgvTratamento.CurrentRow.Index).Value), 0, dgvTratamento.Item(5, dgvTratamento.CurrentRow.Index).Value) > 0, True, False)
+        chk_cirurgiaD.Checked = IIf(IsDBNull(dgvTratamento.Item(5, dgvTratamento.CurrentRow.Index).Value), 0, dgvTratamento.Item(5, dgvTratamento.CurrentRow.Index).Value) > 0
         Num_cirdist.Value = IIf(IsDBNull(dgvTratamento.Item(5, dgvTratamento.CurrentRow.Index).Value), 0, dgvTratamento.Item(5, dgvTratamento.CurrentRow.Index).Value)
 
         ' Same order as above, because chk_corrente_CheckedChanged zeroes Num_corrente.
-        chk_corrente.Checked = IIf(IIf(IsDBNull(dgvTratamento.Item(6, dgvTratamento.CurrentRow.Index).Value), 0, dgvTratamento.Item(6, dgvTratamento.CurrentRow.Index).Value) > 0, True, False)
+        chk_corrente.Checked = IIf(IsDBNull(dgvTratamento.Item(6, dgvTratamento.CurrentRow.Index).Value), 0, dgvTratamento.Item(6, dgvTratamento.CurrentRow.Index).Value) > 0
         Num_corrente.Value = IIf(IsDBNull(dgvTratamento.Item(6, dgvTratamento.CurrentRow.Index).Value), 0, dgvTratamento.Item(6, dgvTratamento.CurrentRow.Index).Value)
 
-        chk_energizacao.Checked = IIf(IIf(IsDBNull(dgvTratamento.Item(7, dgvTratamento.CurrentRow.Index).Value), 0, dgvTratamento.Item(7, dgvTratamento.CurrentRow.Index).Value) > 0, True, False)
+        chk_energizacao.Checked = IIf(IsDBNull(dgvTratamento.Item(7, dgvTratamento.CurrentRow.Index).Value), 0, dgvTratamento.Item(7, dgvTratamento.CurrentRow.Index).Value) > 0
         Num_energ.Value = IIf(IsDBNull(dgvTratamento.Item(7, dgvTratamento.CurrentRow.Index).Value), 0, dgvTratamento.Item(7, dgvTratamento.CurrentRow.Index).Value)
 
         txtSintomas.Text = dgvTratamento.Item(8, dgvTratamento.CurrentRow.Index).Value
@@ -54,7 +54,7 @@ Partial Public Class Form1
         msk_hroperacao.Text = dgvTratamento.Item(15, dgvTratamento.CurrentRow.Index).Value
         ' The operation checkbox follows column 14, the same column as the operation date. An
         ' empty date means no operation.
-        chk_operacao.Checked = IIf(dgvTratamento.Item(14, dgvTratamento.CurrentRow.Index).Value = "", False, True)
+        chk_operacao.Checked = dgvTratamento.Item(14, dgvTratamento.CurrentRow.Index).Value <> ""
         txt_qtdTratamento.Text = dgvTratamento.Item(16, dgvTratamento.CurrentRow.Index).Value
 
         ' The report buttons only become usable once a treatment row has been picked.

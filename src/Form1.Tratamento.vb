@@ -154,7 +154,7 @@ Partial Public Class Form1
                             ExecutaSQL(strSQL)
                         End If
                     Else
-                        If CDate(agendamentos("dt_agenda")) = CDate(Format(dtp_retornoAv2.Value, "dd/MM/yyyy")) Then 'achou o mesmo dia
+                        If CDate(agendamentos("dt_agenda")) = dtp_retornoAv2.Value.Date Then 'achou o mesmo dia
                             MessageBox.Show(Me, "Existe agendamento para avaliação no dia " & agendamentos("dt_agenda") & ".", "Agendar avaliação", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                         Else
                             m = MessageBox.Show(Me, "Existe agendamento para avaliação no dia " & agendamentos("dt_agenda") & ".  Reagendar para o dia " & Format(dtp_retornoAv2.Value, "dd/MM/yyyy") & "?", "Agendar avaliação", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation)
