@@ -3,8 +3,6 @@ Imports System.ComponentModel
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    'Exigido pelo Windows Form Designer
-
 #Region "Eventos do formulário"
     Private Sub chk_energizacao_CheckedChanged(sender As Object, e As EventArgs) Handles chk_energizacao.CheckedChanged
         If chk_energizacao.Checked Then

@@ -214,9 +214,9 @@ Partial Public Class Form1
 
     Private Sub ConfiguraGridTratamento()
 
-        Dim chkTer As New DataGridViewCheckBoxColumn
-        Dim chkQua As New DataGridViewCheckBoxColumn
-        Dim chkQui As New DataGridViewCheckBoxColumn
+        Dim colTer As New DataGridViewCheckBoxColumn
+        Dim colQua As New DataGridViewCheckBoxColumn
+        Dim colQui As New DataGridViewCheckBoxColumn
 
         With dgvTratamento
             .RowHeadersVisible = False
@@ -238,17 +238,17 @@ Partial Public Class Form1
             .Columns.Add("num_energizacao", "Energização")
             .Columns.Add("tx_sintomas", "Sintomas/Obs")
             .Columns.Add("nm_medico", "Médico")
-            .Columns.Add(chkTer)
-            chkTer.HeaderText = "Terça"
-            chkTer.Name = "chkTerca"
-            .Columns.Add(chkQua)
-            chkQua.HeaderText = "Quarta"
-            chkQua.Name = "chkQuarta"
-            .Columns.Add(chkQui)
-            chkQui.HeaderText = "Quinta"
-            chkQui.Name = "chkQuinta"
+            .Columns.Add(colTer)
+            colTer.HeaderText = "Terça"
+            colTer.Name = "chkTerca"
+            .Columns.Add(colQua)
+            colQua.HeaderText = "Quarta"
+            colQua.Name = "chkQuarta"
+            .Columns.Add(colQui)
+            colQui.HeaderText = "Quinta"
+            colQui.Name = "chkQuinta"
             .Columns.Add("hr_ter", "Hora Curativo")
-            .Columns.Add("dt_opercao", "Data Operação")
+            .Columns.Add("dt_operacao", "Data Operação")
             .Columns.Add("hr_operacao", "Hora Operação")
             .Columns.Add("nu_tratamento", "Qtd Tratamento")
 
