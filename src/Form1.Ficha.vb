@@ -204,12 +204,12 @@ Partial Public Class Form1
 
         If PicName.ToString <> "" Then
 
-            If File.Exists(caminhoImagens & PicName.ToString) Then
+            If File.Exists(caminhoImagens & PicName) Then
 
-                streamPic = File.OpenRead(caminhoImagens & PicName.ToString)
+                streamPic = File.OpenRead(caminhoImagens & PicName)
                 picImagem.Image = New System.Drawing.Bitmap(System.Drawing.Image.FromStream(streamPic))
 
-                originalNomeImagem = caminhoImagens & PicName.ToString
+                originalNomeImagem = caminhoImagens & PicName
                 novoNomeArquivo = originalNomeImagem
 
             Else

@@ -57,7 +57,7 @@ Partial Public Class Form1
                     .Rows(linha).Cells(5).Value = dados.Item("fl_cirurgia")
                     .Rows(linha).Cells(6).Value = dados.Item("fl_corrente")
                     ' Both dates come formatted as dd/mm/yyyy, so equal text means the attendance
-                    ' fell on the treatment's start date.
+                    ' fell on the treatment's date.
                     .Rows(linha).Cells(7).Value = (dados.Item("DT_TRATAMENTO").ToString = dados.Item("dt_presenca").ToString)
                 End With
                 linha += 1
@@ -111,15 +111,13 @@ Partial Public Class Form1
             Cmd.CommandText = sSQL
             Cmd.Parameters.AddWithValue("@id_cadastro", CInt(dgvDados.Item(0, dgvDados.CurrentRow.Index).Value))
             Dim dados As OleDbDataReader = Cmd.ExecuteReader
-            Dim linha As Long
-            linha = dgvDados.RowCount
             ' If no row matches, every field keeps the previously shown record's values.
             Do While dados.Read
                 lblId_cadastro.Text = dados.Item("id_cadastro").ToString
                 txtnome.Text = dados.Item("nm_nome").ToString
                 txtnomemae.Text = dados.Item("nm_mae").ToString
-                mskdtnascimento.Text = If(dados.Item("dt_nascimento").ToString, "")
-                mskCPF.Text = If(dados.Item("nu_cpf").ToString, "")
+                mskdtnascimento.Text = dados.Item("dt_nascimento").ToString
+                mskCPF.Text = dados.Item("nu_cpf").ToString
                 txtendereco.Text = dados.Item("tx_endereco").ToString
                 txtnumero.Text = dados.Item("nu_numero").ToString
                 txtcomplemento.Text = dados.Item("tx_complemento").ToString
@@ -445,11 +443,11 @@ Partial Public Class Form1
             Dim idTratamento As Integer = CInt(CBTrat.Text)
             If inclui_presenca Then
                 ' The date goes in as double-quoted text built from the DateTimePicker value, and
-                ' the booleans concatenate as True or False. id_presenca is computed by presenca()
+                ' the booleans concatenate as True or False. id_presenca is computed by proximaPresenca()
                 ' before the insert.
                 sSQL = ("insert into presenca (id_cadastro,id_tratamento, id_presenca, DT_PRESENCA, FL_ENERGIZACAO, FL_CIRURGIA, FL_CORRENTE) values (" & dgvDados.Item(0, dgvDados.CurrentRow.Index).Value & ", " &
                 idTratamento & ", " &
-                presenca(dgvDados.Item(0, dgvDados.CurrentRow.Index).Value) & "," &
+                proximaPresenca(dgvDados.Item(0, dgvDados.CurrentRow.Index).Value) & "," &
                 """" & dtp_presenca.Value & """, " &
                 chkEnergizacao.Checked & "," &
                 chkCirurgia.Checked & ", " &
@@ -489,7 +487,7 @@ Partial Public Class Form1
         MessageBoxButtons.OK,
         MessageBoxIcon.Information)
     End Sub
-    Private Function presenca(cad As Integer) As Integer
+    Private Function proximaPresenca(cad As Integer) As Integer
         Dim sSQL As String
 
         ' Attendance numbers restart within each person and treatment. With a highest existing

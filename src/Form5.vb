@@ -9,7 +9,7 @@ Public Class Form5
             MsgBox("Serão carregados os valores padrão do sistema.")
         End If
 
-        buscadinamica = CInt(LeArquivoINI(arquivoIni, "Opcoes", "buscadinamica", 0))
+        buscadinamica = LeArquivoINI(arquivoIni, "Opcoes", "buscadinamica", 0)
         txt_qtd.Text = buscadinamica
 
         LocalBanco = LeArquivoINI(arquivoIni, "Opcoes", "localbanco", "")

@@ -4,7 +4,7 @@
 ''' </summary>
 Public Class FrmDesobsessao
 
-    Private Sub Desobsessao_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub FrmDesobsessao_Load(sender As Object, e As EventArgs) Handles Me.Load
         Call PreencheGridDesobsessao()
     End Sub
 

@@ -139,11 +139,7 @@ Module modDataBase
             LocalBackup = "C:\DALDEROBackup\"
         End If
         If Right(LocalBackup, 1) <> IO.Path.DirectorySeparatorChar Then LocalBackup &= IO.Path.DirectorySeparatorChar
-        If Form5.chk_idade.Checked Then
-            MostraIdade = True
-        Else
-            MostraIdade = False
-        End If
+        MostraIdade = Form5.chk_idade.Checked
         If Form5.cbdestaque.Text <> "" Then
             CorDestaque = Form5.cbdestaque.Text
         Else
