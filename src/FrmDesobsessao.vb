@@ -152,7 +152,6 @@ Public Class FrmDesobsessao
     End Sub
 
     Private Sub btnSair_Click(sender As Object, e As EventArgs) Handles btnSair.Click
-        ' While the button is being clicked, the active form is this one.
-        Form.ActiveForm.Close()
+        Me.Close()
     End Sub
 End Class

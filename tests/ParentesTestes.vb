@@ -126,9 +126,12 @@ Public Class ParentesTestes
         NaInterface(Sub() Responder(Sub() Forms.Form1.DesobsessãoToolStripMenuItem.PerformClick(),
                                     CType(Sub(j)
                                               lista = String.Join(";", Forms.FrmDesobsessao.dgvDesobsessao.Rows.Cast(Of DataGridViewRow).Select(Function(l) $"{l.Cells(2).Value} {l.Cells(3).Value} {l.Cells(6).Value}"))
-                                              j.Close()
+                                              ' Sair closes this screen, even while another form is the active one.
+                                              Forms.Form1.Activate()
+                                              CType(j, FrmDesobsessao).btnSair.PerformClick()
                                           End Sub, Action(Of Form))))
         Assert.Equal("Bruno José True", lista)
+        NaInterface(Sub() Assert.Equal({False, True}, {Forms.FrmDesobsessao.Visible, Forms.Form1.Visible}))
     End Sub
 
     <Fact>
